@@ -1,0 +1,57 @@
+Partial Class frmMain
+	Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LabelDatf24 As System.Windows.Forms.Label
+    Friend WithEvents LabelDatf25 As System.Windows.Forms.Label
+    Friend WithEvents LabelDatf26 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents LabelY1 As System.Windows.Forms.Label
+    Friend WithEvents lblDatfQY1 As System.Windows.Forms.Label
+    Friend WithEvents lblDatfMY1 As System.Windows.Forms.Label
+    Friend WithEvents LabelY2 As System.Windows.Forms.Label
+    Friend WithEvents lblDatfQY2 As System.Windows.Forms.Label
+    Friend WithEvents lblDatfMY2 As System.Windows.Forms.Label
+    Friend WithEvents LabelMX2 As System.Windows.Forms.Label
+    Friend WithEvents LabelMX1 As System.Windows.Forms.Label
+    Friend WithEvents LabelKenteiM As System.Windows.Forms.Label
+    Friend WithEvents LabelMY2 As System.Windows.Forms.Label
+    Friend WithEvents LabelMY1 As System.Windows.Forms.Label
+    Friend WithEvents LabelQY2 As System.Windows.Forms.Label
+    Friend WithEvents lblResf36 As System.Windows.Forms.Label
+    Friend WithEvents lblResf37 As System.Windows.Forms.Label
+    Friend WithEvents lblResf32 As System.Windows.Forms.Label
+    Friend WithEvents lblResf29 As System.Windows.Forms.Label
+    Friend WithEvents lblResf23 As System.Windows.Forms.Label
+    Friend WithEvents LabelQY1 As System.Windows.Forms.Label
+    Friend WithEvents LabelQX2 As System.Windows.Forms.Label
+    Friend WithEvents LabelQX1 As System.Windows.Forms.Label
+    Friend WithEvents LabelKenteiQ As System.Windows.Forms.Label
+    Friend WithEvents lblResf24 As System.Windows.Forms.Label
+    Friend WithEvents lblResf22 As System.Windows.Forms.Label
+    Friend WithEvents lblResf21 As System.Windows.Forms.Label
+    Friend WithEvents lblResf20 As System.Windows.Forms.Label
+    Friend WithEvents lblResf25 As System.Windows.Forms.Label
+    Friend WithEvents lblResf26 As System.Windows.Forms.Label
+    Friend WithEvents lblResf28 As System.Windows.Forms.Label
+    Friend WithEvents lblResf27 As System.Windows.Forms.Label
+    Friend WithEvents lblResf31 As System.Windows.Forms.Label
+    Friend WithEvents lblResf30 As System.Windows.Forms.Label
+    Friend WithEvents lblResf33 As System.Windows.Forms.Label
+    Friend WithEvents lblResf34 As System.Windows.Forms.Label
+    Friend WithEvents lblResf35 As System.Windows.Forms.Label
+    Friend WithEvents lblResf38 As System.Windows.Forms.Label
+    Friend WithEvents lblResf39 As System.Windows.Forms.Label
+    Friend WithEvents LabelFY2 As System.Windows.Forms.Label
+    Friend WithEvents LabelFY1 As System.Windows.Forms.Label
+    Friend WithEvents LabelFX2 As System.Windows.Forms.Label
+    Friend WithEvents LabelFX1 As System.Windows.Forms.Label
+    Friend WithEvents lblResf43 As System.Windows.Forms.Label
+    Friend WithEvents lblResf44 As System.Windows.Forms.Label
+    Friend WithEvents lblResf42 As System.Windows.Forms.Label
+    Friend WithEvents lblResf41 As System.Windows.Forms.Label
+    Friend WithEvents lblResf40 As System.Windows.Forms.Label
+    Friend WithEvents lblResf45 As System.Windows.Forms.Label
+    Friend WithEvents lblResf46 As System.Windows.Forms.Label
+    Friend WithEvents ImgTool As System.Windows.Forms.ImageList
+    Friend WithEvents lblResf47 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,10 @@
+Imports System.Drawing.Printing
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows フォーム デザイナで生成されたコード "
+
+#End Region
+
+End Class
