@@ -1,0 +1,13 @@
+#!/usr/bin/env bash
+# Starts one program of the suite as its user does: ./start.sh NNN [Name=Value ...]
+# A design program (NNN = 001..016 but 013) runs through the host stand-in (stubs/Host) on its
+# sample export stubs/samples/NNN.txt: import and check with /S=0, then the viewer with /S=1.
+# Name=Value pairs are host settings written to the Import key (e.g. Snow=1).
+set -e
+cd "$(dirname "$0")"
+n=$1; shift
+export LANG=ja_JP.UTF-8 MONO_IOMAP=all DISPLAY=${DISPLAY:-:99}
+exe=${n}_Project/src/bin/Debug/Project.exe
+[ -f "$exe" ] || dotnet build -v q ${n}_Project/src/Project.vbproj >/dev/null
+[ -f stubs/Host/bin/Debug/Host.exe ] || dotnet build -v q stubs/Host/Host.vbproj >/dev/null
+exec mono stubs/Host/bin/Debug/Host.exe "$n" "stubs/samples/$n.txt" "$@"

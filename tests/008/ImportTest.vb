@@ -1,0 +1,22 @@
+Imports Project
+Imports Xunit
+
+Public Class ImportTest
+
+    <Fact>
+    Public Sub ImportChecksEveryMemberIntoTheWorkFile()
+        Dim work As String = ImportSample("008")
+        Dim datf(BeamRC.Dnmax) As Single, resf(BeamRC.Rnmax) As Single
+        Dim dati(BeamRC.Snmax) As Integer, opt(9) As Integer, ud(2) As Integer, kei_mat(10) As Integer
+        Dim title As String = ""
+        WorkFile.OpenAs(GetType(BeamRC), work)
+        Try
+            datsize = BeamRC.DATA_BYTE
+            BeamRC.beam_ref(datf, dati, resf, opt, ud, title, kei_mat, 2)
+        Finally
+            WorkFile.CloseAs(GetType(BeamRC))
+        End Try
+        Assert.Equal("WG2 東側壁梁", title)
+    End Sub
+
+End Class
