@@ -13,7 +13,7 @@ runner=$(ls -d ${NUGET_PACKAGES:-~/.nuget/packages}/xunit.runner.console/2.9.3/t
 mkdir -p TestResults
 xml=TestResults/results-$$.xml
 set +e
-libs=$(for n in ${@:-$(ls tests | grep -v Common)}; do echo tests/$n/bin/Debug/Tests$n.dll; done)
+libs=$(for n in ${@:-$(cd tests && ls -d [0-9]*)}; do echo tests/$n/bin/Debug/Tests$n.dll; done)
 mono "$runner" $libs -parallel none -noshadow -xml $xml
 code=$?
 set -e
