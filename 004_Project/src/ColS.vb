@@ -21,6 +21,8 @@ Module ColS
 	Public blt_h As Single
 	Public delta As Single
 	Public import As Integer
+	Public con_use As Single
+	Public con_mat As Integer
 	''' <summary>
 	''' MAX_RESF (28) is used as an error number, as the resf index of F and as a datf1 index in the
 	''' printout, so changing it moves all three.
