@@ -131,14 +131,14 @@ Partial Public Class frmMain
             For i = 1 To counter
                 ' Each member's record starts at (i - 1) * datsize + 1; member 3 with datsize 50
                 ' starts at 101.
-                title_fil(s, 1, (i - 1) * datsize + 1)
+                title_fil_w(s, 1, (i - 1) * datsize + 1)
                 cboTitle.Items.Add(Trim(s))
             Next i
         Else
             For i = 1 To ng_count
                 ' In mode 1 the list shows only failing members, so the record offset comes from
                 ' the member number in ng_index, not from the list position.
-                title_fil(s, 1, (ng_index(i) - 1) * datsize + 1)
+                title_fil_w(s, 1, (ng_index(i) - 1) * datsize + 1)
                 cboTitle.Items.Add(Trim(s))
             Next i
         End If
@@ -295,7 +295,7 @@ L_1:
                         ' selects which result is shown.
                         s(i \ 2 + 3) = Format(t_to_kn(resf(i * 21 + ud(i))), "######0.0")
 
-                        s(i \ 2 + 5) = Format(t_to_kn(resf(i * 21 + 19)), "######.0.")
+                        s(i \ 2 + 5) = Format(t_to_kn(resf(i * 21 + 19)), "######0.0")
 
                     End If
 
@@ -502,6 +502,7 @@ L_1:
             Next i
 
             If ng_count = 0 Then
+                beam_ref(datf, dati, resf, opt, ud, title, kei_mat, current, 0)
                 MsgBox("NG部材はありません", MsgBoxStyle.OkOnly Or MsgBoxStyle.Information, job_name)
                 cboMode.SelectedIndex = 0
                 Exit Sub
@@ -562,7 +563,7 @@ L_1:
 
     End Sub
 
-    Private Sub btnCalc1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCalc1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc1.Click
         Dim i As Integer
         get_val()
 

@@ -12,11 +12,16 @@ Public Class ImportTest
         WorkFile.OpenAs(GetType(BeamRC), work)
         Try
             datsize = BeamRC.DATA_BYTE
+            mode = 0
+            BeamRC.beam_ref(datf, dati, resf, opt, ud, title, kei_mat, 1)
+            Assert.Equal("WG1", title)
+            ' seismic bending ratio at the left end, as the viewer shows it
+            Assert.InRange(resf(7), 0.295!, 0.305!)
             BeamRC.beam_ref(datf, dati, resf, opt, ud, title, kei_mat, 2)
+            Assert.Equal("WG2 東側壁梁", title)
         Finally
             WorkFile.CloseAs(GetType(BeamRC))
         End Try
-        Assert.Equal("WG2 東側壁梁", title)
     End Sub
 
 End Class
