@@ -13,7 +13,7 @@ if ! locale -a | grep -qi '^ja_JP.utf8$'; then
   grep -q '^ja_JP.UTF-8' /etc/locale.gen || echo 'ja_JP.UTF-8 UTF-8' >> /etc/locale.gen
   locale-gen
 fi
-if ! xdpyinfo -display :99 >/dev/null 2>&1 && ! pgrep -x Xvfb >/dev/null; then
+if ! pgrep -f "Xvfb :99 " >/dev/null; then
   (Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &)
   sleep 2
 fi
