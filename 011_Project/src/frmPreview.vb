@@ -221,6 +221,9 @@ Public Class frmPreview
         
         prev_data_num = data_num
         prev_zoom_num = zoom_num
+        ' The preview leaves its own print controller on the document; a later Print must go to
+        ' the printer again.
+        PrintPreviewControl1.Document.PrintController = New System.Drawing.Printing.StandardPrintController()
 	End Sub
 	
 	'******************************************************************************
