@@ -6,6 +6,7 @@
 set -e
 cd "$(dirname "$0")"
 n=$1; shift
+[ "$n" = 013 ] && exec ./start-013.sh "$@"   # the launcher: no host, see start-013.sh
 export LANG=ja_JP.UTF-8 MONO_IOMAP=all DISPLAY=${DISPLAY:-:99}
 exe=${n}_Project/src/bin/Debug/Project.exe
 [ -f "$exe" ] || dotnet build -v q ${n}_Project/src/Project.vbproj >/dev/null

@@ -580,7 +580,7 @@ Public Class frmMain
             ' together.
             Dim lvi As New ListViewItem(strFolder, CInt(nFolder - 1))
             ListViewEx.Items.Add(lvi)
-            lvi.SubItems.Add(IO.Path.GetFileNameWithoutExtension(CStr(strExName(nSort))))
+            lvi.SubItems.Add(If(nFolder = 4, CStr(strExName(nSort)), IO.Path.GetFileNameWithoutExtension(CStr(strExName(nSort)))))
             lvi.SubItems.Add(strTime)
 
         Next
