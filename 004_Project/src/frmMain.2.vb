@@ -510,6 +510,7 @@ Partial Public Class frmMain
 
 			If ng_count = 0 Then
 				MsgBox("NG部材はありません", MsgBoxStyle.Information, job_name)
+				rc = col_ref(datf1, datf2, dati, opt, resf1, title, current, 0)	' 表示中の部材に戻す
 				' With no failing members the combo goes back to mode 0 and mode itself is never
 				' changed.
 				cboMode.SelectedIndex = 0
