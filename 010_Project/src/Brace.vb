@@ -25,6 +25,8 @@ Module Brace
     Public memb_index(4) As Integer
     Public err_index(9) As Integer
     Public import As Integer
+    Public con_use As Single
+    Public con_mat As Integer
     Public Const EP As Single = 0.001
     Sub Main()
 

@@ -250,7 +250,7 @@ Public Class frmMain
             Dim i As Integer
             For i = 1 To counter
                 ' The scan loads every member in turn into datf, dati and resf. The display is
-                ' therefore reloaded from position 1 afterwards.
+                ' therefore reloaded afterwards: the member shown when none is NG, else position 1.
                 ret = Brace.brace_ref(datf, dati, resf, title, i, 0)
                 Dim err_c As Integer = 0
                 Dim j As Integer
@@ -267,6 +267,7 @@ Public Class frmMain
 
             Next
             If ng_count = 0 Then
+                ret = Brace.brace_ref(datf, dati, resf, title, current, 0)
                 MsgBox("NG部材はありません", vbInformation, Project.job_name)
                 cboMode.SelectedIndex = 0
                 Exit Sub
