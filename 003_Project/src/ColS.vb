@@ -25,7 +25,6 @@ Module ColS
     Public Const EP As Single = 0.001
     Public Const UNT1 As Single = 0.001
     Public Const UNT2 As Single = 0.00001
-    Public calc_opt1 As Integer = 1
     Public bar_ft(3, 2) As Single
     Public bar_at(11) As Single
     Public bar_m_c(3) As String

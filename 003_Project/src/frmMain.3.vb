@@ -186,6 +186,7 @@ Partial Public Class frmMain
             Next
             If ng_count = 0 Then
                 MsgBox("NG部材はありません", vbOKOnly + vbInformation, job_name)
+                col_ref(datf1, datf2, dati, opt, resf1, resf2, resi, title, current, 0)
                 cboMode.SelectedIndex = 0
                 Return
             End If
