@@ -378,6 +378,7 @@ Module WallSRC
         End If
         i1 = f1(0) + 0.1
         i2 = f1(1) + 0.1
+        For i = 0 To 3 : datf(21 + 4 * lr + i) = 0 : Next
         ' Which steel sizes feed datf(37 + lr) depends on the direction and on which of the two
         ' steel flags (i1, i2) are set.
         If xy = 0 Then

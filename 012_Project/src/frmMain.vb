@@ -183,7 +183,8 @@ Public Class frmMain
         sdati(j) = datf(21 + 4 * i + j)
       Next j
       sdati(4) = 0
-      ' When the first steel value is 0.1 or less, the label is not written.
+      ' When the first steel value is 0.1 or less, the label is left blank.
+      Me.LabelDatf(9 + i).Text = ""
       If sdati(0) > 0.1 Then
         Me.LabelDatf(9 + i).Text = shape_steel(sdati)
       End If
@@ -215,6 +216,7 @@ Public Class frmMain
         sdati(j) = datf(29 + 4 * i + j)
       Next j
       sdati(4) = 0
+      Me.LabelDatf(15 + i).Text = ""
       If sdati(0) > 0.1 Then
         Me.LabelDatf(15 + i).Text = shape_steel(sdati)
       End If
@@ -238,7 +240,8 @@ Public Class frmMain
       Me.LabelDatf(20).Text = Format(datf(40), "#####0")
     End If
     ' When these three lengths sum below 0.1, the wall is treated as having no opening and the
-    ' opening fields are skipped.
+    ' opening fields are left blank.
+    For j = 22 To 31 : Me.LabelDatf(j).Text = "" : Next j
     If (datf(4) + datf(5) + datf(43)) < 0.1 Then
       Me.LabelDatf(21).Text = "無開口耐震壁"
     Else
@@ -511,6 +514,7 @@ Public Class frmMain
       Next i
       '
       If ng_count = 0 Then
+        i = swall_ref(datf, dati, resf, title, kei_mat, current, 0)
         MsgBox("NG部材はありません", MsgBoxStyle.Information, job_name)
         cboMode.SelectedIndex = 0
         Exit Sub
