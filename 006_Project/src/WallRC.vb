@@ -480,7 +480,7 @@ Module WallRC
         ' Prints from record pr_data_count onward. Returns the next record to print, or 0 when all
         ' are done.
         For k As Integer = flag To counter
-            iires = swall_ref(temp, iidat, res, title, idat, k)
+            iires = swall_ref(temp, iidat, res, title, idat, k, 1)
             If iires > 0 Then
                 Call swall_181(g, temp, iidat, res, title, idat)
                 nn = nn + 1 '枠内

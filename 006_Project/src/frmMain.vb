@@ -108,14 +108,14 @@ Public Class frmMain
                 ' Each member's record starts at a multiple of datsize. Member 3, for example,
                 ' starts at 2*datsize+1.
                 k = (i - 1) * datsize + 1
-                title_fil(ret, 1, k)
+                title_fil_w(ret, 1, k)
                 cboTitle.Items.Add(Trim(ret))
             Next i
         Else
             For i = 1 To ng_count
                 ' In NG mode the list shows only the members recorded in ng_index, in scan order.
                 k = (ng_index(i) - 1) * datsize + 1
-                title_fil(ret, 1, k)
+                title_fil_w(ret, 1, k)
                 cboTitle.Items.Add(Trim(ret))
             Next i
         End If
@@ -461,6 +461,7 @@ Public Class frmMain
                 End If
             Next i
             If ng_count = 0 Then
+                swall_ref(datf, dati, resf, title, kei_mat, current, 0)
                 MsgBox("NG部材はありません", MsgBoxStyle.Information, job_name)
                 cboMode.SelectedIndex = 0
             Else
