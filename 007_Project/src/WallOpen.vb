@@ -510,8 +510,8 @@ Module WallOpen
         Sr = 100 * z * atf(atS + dati(2))
         ' Ratio of bar area to wall section per spacing. For example, 254 mm² at thickness 180 and
         ' spacing 200 gives 0.0071, printed as 0.71 %.
-        resf(2) = Sr / (datf(0) * dati(1))
-        resf(3) = Sm / (datf(0) * dati(3))  '横筋を追加
+        resf(2) = Sm / (datf(0) * dati(1))
+        resf(3) = Sr / (datf(0) * dati(3))  '横筋を追加
 
         '開口補強筋
         If bar_maru(5) = 0 Then
@@ -799,7 +799,7 @@ Module WallOpen
         pr_page(g, n_page)
         flg = 0 : yct = 0
         For n = ndat To counter
-            If swall_ref(datf, dati, resf, title, kei_mat, n) > 0 Then
+            If swall_ref(datf, dati, resf, title, kei_mat, n, 1) > 0 Then
                 swall_181(g, datf, dati, resf, title, kei_mat)
                 yct += 1
                 ' A column holds pr_yn members. With pr_xn = 1 the page ends there, otherwise a

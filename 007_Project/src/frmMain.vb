@@ -589,6 +589,7 @@ Public Class frmMain
             Next
 
             If ng_count = 0 Then
+                Call swall_ref(datf, dati, resf, title, kei_mat, current, 0)
                 MsgBox("NG部材はありません", MsgBoxStyle.Information Or MsgBoxStyle.ApplicationModal, job_name)
                 ' Setting the index back to 0 raises this handler again; mode is still 0 at that
                 ' point, so the early exit at the top stops the second pass.
