@@ -14,6 +14,8 @@ Module BeamS
     Public stl_mat, blt_n, htb_mat, blt_d, blt_p As Integer
     Public blt_h, delta As Single
     Public import As Integer
+    Public con_use As Single
+    Public con_mat As Integer
     Public nKanwa As Integer
     Public stl_f(5), stl_40(5), blt_r(4), c0(5) As Single
     Public stl_c(5) As String

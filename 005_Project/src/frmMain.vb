@@ -209,9 +209,9 @@ Public Class frmMain
         Dim n1 As Integer
         n1 = -1
         Dim i As Integer
-        ' Only the first positive err_index among 0 to 5 is shown, in this order of priority; n1
+        ' Only the first positive err_index among 0 to 7 is shown, in this order of priority; n1
         ' stays -1 when none is set.
-        For i = 0 To 5
+        For i = 0 To 7
             If err_index(i) > 0 Then
                 n1 = i
                 Exit For
@@ -554,8 +554,8 @@ Public Class frmMain
             ng_count = 0
             Dim i As Integer
             ' Scans every member; any positive err_index from 0 to 9 marks it NG, and ng_index is
-            ' filled from 1. The scan leaves the last member loaded, which is why the branch below
-            ' reloads current.
+            ' filled from 1. The scan leaves the last member loaded, which is why both branches below
+            ' reload current.
             For i = 1 To counter
                 Call beam_ref(datf1, datf2, dati, opt, resf, resi, title, l_name, r_name, i, 0)
                 Dim j As Integer, n As Integer
@@ -571,6 +571,7 @@ Public Class frmMain
                 End If
             Next
             If ng_count = 0 Then
+                Call beam_ref(datf1, datf2, dati, opt, resf, resi, title, l_name, r_name, current, 0)
                 MsgBox("NG部材はありません", MsgBoxStyle.Information, job_name)
                 cboMode.SelectedIndex = 0
             Else
