@@ -301,6 +301,7 @@ Module WallSRC
             datf(18) = val_f(7) : dati(20) = val_f(8) + 0.1
 
             datf(10) = val_f(9)
+            dati(2) = 0 : dati(3) = 0 : dati(21) = 0
             If val_f(10) > 0.1 Then dati(2) = 1
             If val_f(11) > 0.1 Then dati(3) = 1
             n = 0

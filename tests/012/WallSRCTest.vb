@@ -6,9 +6,9 @@ Public Class WallSRCTest
     Private datf(WallSRC.Dnmax) As Single, dati(WallSRC.Snmax) As Integer, resf(WallSRC.Rnmax) As Single
     Private kei_mat(10) As Integer, title As String = ""
 
-    ''' <summary>Imports the sample and reads member n back as the viewer does.</summary>
-    Private Sub Read(ByVal n As Integer)
-        Dim work As String = ImportSample("012")
+    ''' <summary>Reads member n of the work file (the imported sample unless given) back as the viewer does.</summary>
+    Private Sub Read(ByVal n As Integer, Optional ByVal work As String = Nothing)
+        If work Is Nothing Then work = ImportSample("012")
         WorkFile.OpenAs(GetType(WallSRC), work)
         Try
             datsize = WallSRC.DATA_BYTE : mode = 0
@@ -29,6 +29,20 @@ Public Class WallSRCTest
         Assert.Equal(630.0!, resf(7), 1)
         Assert.Equal(512.9!, resf(6), 1)
         Assert.Equal({1, 1, 1}, WallSRC.err_index.Take(3).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub EachImportedWallTakesOnlyItsOwnSideFlags()
+        ' SW2 (one side free: outer wall) before SW1 (all four sides bound: inner wall)
+        Dim lines() As String = IO.File.ReadAllLines(SamplePath("012"))
+        Dim export As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(export, String.Join(vbCrLf, lines.Take(2).Concat(lines.Skip(14)).Concat(lines.Skip(2).Take(12))) & vbCrLf)
+        Dim work As String = Host.Prepare("012", export, {})
+        Assert.Equal(0, Host.RunProgram("012", "/S=0", 120000))
+        Read(2, work)
+        Assert.Equal("SW1", title)
+        Assert.Equal(0, dati(21))
+        Assert.Equal(5324.0!, resf(6), 0)
     End Sub
 
     <Fact>
