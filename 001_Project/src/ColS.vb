@@ -499,7 +499,7 @@ Module ColS
         base_type = 0
         If dati(0) = 4 Then
             If datf2(1) > datf2(0) + 0.1 Then base_type = 1
-        Else
+        ElseIf dati(0) <> 5 Then
             base_type = dati(1)
         End If
 
@@ -566,7 +566,7 @@ Module ColS
         anc_nu(1) = datf1(26 - 2 * base_type)
         anc_nu(2) = datf1(30 - 2 * base_type)
         anc_nu(3) = datf1(34 - 2 * base_type)
-        anc_nu(4) = datf1(36 - 2 * base_type)
+        anc_nu(4) = datf1(38 - 2 * base_type)
 
         anc_m(1) = datf1(27 - 2 * base_type)
         anc_m(2) = datf1(31 - 2 * base_type)
@@ -1079,7 +1079,7 @@ Module ColS
 
         data_txt(0) = data_txt(0) & " " & get_steel_name(dati(0), dati(2))
 
-        If dati(0) < 4 Then
+        If bas_type < 13 Then
             If dati(1) = 0 Then
                 data_txt(0) = data_txt(0) & " (強軸方向 X)"
             Else

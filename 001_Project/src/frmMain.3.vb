@@ -493,6 +493,7 @@ Partial Public Class frmMain
 			Next 
 			If ng_count = 0 Then
 				MsgBox("NG部材はありません", MsgBoxStyle.Information, job_name)
+				base_ref(datf1, datf2, dati, resf1, title, current, 0)
 				cboMode.SelectedIndex = 0
 			Else
 				mode = 1
