@@ -38,6 +38,7 @@ Public Class WallSRCTest
         Dim export As String = IO.Path.GetTempFileName()
         IO.File.WriteAllText(export, String.Join(vbCrLf, lines.Take(2).Concat(lines.Skip(14)).Concat(lines.Skip(2).Take(12))) & vbCrLf)
         Dim work As String = Host.Prepare("012", export, {})
+        IO.File.Delete(export)
         Assert.Equal(0, Host.RunProgram("012", "/S=0", 120000))
         Read(2, work)
         Assert.Equal("SW1", title)
