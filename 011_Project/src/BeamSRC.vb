@@ -2043,7 +2043,7 @@ Module BeamSRC
         Dim dt As Single
         '
         For i = 0 To 2
-            If ud(i) = -1 Then Continue For
+            If ud(i * 2) = -1 Then Continue For
             If dati(i * 6) + dati(i * 6 + 1) > dati(i * 6 + 2) + dati(i * 6 + 3) Then
                 k = dati(i * 6) : j = dati(i * 6 + 1)
             Else
@@ -2369,10 +2369,10 @@ Module BeamSRC
                 If ud(0) <> -1 Then
                     u = 0
                 Else
-                    u = 2
+                    u = 4
                 End If
             Else
-                u = 1
+                u = 2
             End If
             If ud(u) <> -1 Then
                 For j = 0 To 7

@@ -480,9 +480,9 @@ Partial Public Class frmMain
                 ' positions: 60 to 64 deflection, 65 long-term deflection, 66 and 67 full plastic
                 ' ratio.
                 If j = 1 Then
-                    k = 1
-                Else
                     k = 3
+                Else
+                    k = 1
                 End If
                 If ud(k) <> -1 Then
                     yy(66 + j) = Format(resf(k, 28), "##0.00")
@@ -743,6 +743,7 @@ Partial Public Class frmMain
 
             ' NG材が無い場合
             If ng_count = 0 Then
+                BeamSRC.beam_ref(datf1, datf2, dati1, dati2, resf, opt, ud, title, l_name, r_name, kei_mat, current, 0)
                 MsgBox("NG部材はありません", MsgBoxStyle.Information, job_name)
                 ' mode is still 0 here, so the change event this raises returns at the first check
                 ' without recalculating.
