@@ -321,7 +321,7 @@ Partial Public Class frmMain
 				'*** tau ***
 				If i <> 1 And skip_tau = 0 Then
 					datbuf(i + 21) = Format(resf(i * 21 + 20), "#####0.00")
-					If resf(i * 21 + 20) > resf(67) Then
+					If resf(i * 21 + 20) > 0.1 * resf(67) Then
 						errbuf(i + 21) = 1
 					End If
 				End If
@@ -333,8 +333,8 @@ Partial Public Class frmMain
 			For i As Integer = 0 To 1
 				datbuf(24 + i) = Format(resf(68 + i), "#####0.00")
 				' Average bond stress is checked against two thirds of the same allowable resf(67)
-				' used for tau.
-				If resf(68 + i) > resf(67) / 1.5 Then
+				' used for tau, scaled by 0.1 as beam_150 scales the stresses.
+				If resf(68 + i) > 0.1 * resf(67) / 1.5 Then
 					errbuf(24 + i) = 1
 				End If
 			Next 
@@ -580,6 +580,7 @@ Partial Public Class frmMain
 			Next 
 			
 			If ng_count = 0 Then
+				beam_ref(datf, dati, resf, opt, ud, title, l_name, r_name, kei_mat, current, 0)
 				MsgBox("NG部材はありません", MsgBoxStyle.Information, job_name)
 				cboMode.SelectedIndex = 0
 				Exit Sub
