@@ -116,8 +116,8 @@ Module BeamRC
         bar_m_c(0) = "SD295"
         bar_m_c(1) = "SD345"
         bar_m_c(2) = "SD390"
-        bar_m_c(3) = "SR235"
-        bar_m_c(4) = "SR295"
+        bar_m_c(3) = "SD490"
+        bar_m_c(4) = "SR235" : bar_m_c(5) = "SR295"
         '
         bar_ft(0, 0) = 2000 : bar_ft(0, 1) = 3000
         ' get_bar_ft reads only column 1. The first index is the material index taken from
@@ -1236,9 +1236,9 @@ Module BeamRC
             End If
         Else
             If bar_maru(6) <> 1 Then
-                w_title(1) = w_title(1) & bar_m_c(4)
+                w_title(1) = w_title(1) & bar_m_c(5)
             Else
-                w_title(1) = w_title(1) & bar_m_c(3)
+                w_title(1) = w_title(1) & bar_m_c(4)
             End If
         End If
         If m3 <> -1 Then
@@ -1247,9 +1247,9 @@ Module BeamRC
                 w_title(2) = w_title(2) & bar_m_c(m3)
             Else
                 If bar_maru(6) < 2 Then
-                    w_title(2) = w_title(2) & bar_m_c(3)
-                Else
                     w_title(2) = w_title(2) & bar_m_c(4)
+                Else
+                    w_title(2) = w_title(2) & bar_m_c(5)
                 End If
             End If
         End If
@@ -1363,9 +1363,9 @@ Module BeamRC
                     get_bar_ft = bar_ft(kei_mat(nBar), 1)
                 Else
                     If bar_maru(6) <> 1 Then
-                        get_bar_ft = bar_ft(4, 1)
+                        get_bar_ft = bar_ft(5, 1)
                     Else
-                        get_bar_ft = bar_ft(3, 1)
+                        get_bar_ft = bar_ft(4, 1)
                     End If
                 End If
             Case 1
@@ -1373,9 +1373,9 @@ Module BeamRC
                     get_bar_ft = bar_ft(kei_mat(nBar), 1)
                 Else
                     If bar_maru(6) < 2 Then
-                        get_bar_ft = bar_ft(3, 1)
-                    Else
                         get_bar_ft = bar_ft(4, 1)
+                    Else
+                        get_bar_ft = bar_ft(5, 1)
                     End If
                 End If
             Case Else
@@ -1383,9 +1383,9 @@ Module BeamRC
                     get_bar_ft = bar_ft(kei_mat(nBar), 1)
                 Else
                     If bar_maru(6) <> 1 Then
-                        get_bar_ft = bar_ft(4, 1)
+                        get_bar_ft = bar_ft(5, 1)
                     Else
-                        get_bar_ft = bar_ft(3, 1)
+                        get_bar_ft = bar_ft(4, 1)
                     End If
                 End If
         End Select

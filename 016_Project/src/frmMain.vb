@@ -297,6 +297,7 @@ Public Class frmMain
         End If
 
         ' current is the 1-based position in the list now shown, which may be the NG list.
+        frm_act = 1
         cboTitle.SelectedIndex = current - 1
 
         frm_act = 0
@@ -351,7 +352,7 @@ Public Class frmMain
         '終局せん断力 Qau
         If dati(28) = 1 Then
             sbuf(0) = "柱のせん断力の割増しによる"
-        ElseIf dati(28) = 2 Then
+        Else
             sbuf(0) = "梁の降伏曲げによる"
         End If
         Call num_out_00(resf(5), sbuf(1))
@@ -587,6 +588,7 @@ Public Class frmMain
             Next
 
             If ng_count = 0 Then
+                Call panel_ref(datf, dati, resf, title, kei_mat, current, 0)
                 Call MsgBox("NG部材はありません", MsgBoxStyle.Information, job_name)
                 ' Setting the index back to 0 re-raises this event; mode is still 0, so it returns
                 ' at once.
