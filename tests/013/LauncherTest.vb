@@ -17,6 +17,7 @@ Public Class LauncherTest
     Private ReadOnly seen As New List(Of String)
     Private WithEvents answerer As New Timer With {.Interval = 50}
     Private Answer As String = ""
+    Private ShowFolder, DefaultDir As Boolean
 
     Public Sub New()
         Directory.CreateDirectory(Path.Combine(dir, "v1.2"))
@@ -42,7 +43,11 @@ Public Class LauncherTest
 
     Private Sub answerer_Tick(sender As Object, e As EventArgs) Handles answerer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If TypeOf f Is InpNameDlg Then
+            If TypeOf f Is ViewOptDlg Then
+                CType(f, ViewOptDlg).ChkShowFolder.Checked = ShowFolder
+                CType(f, ViewOptDlg).ChkDefaultExDir.Checked = DefaultDir
+                CType(f, ViewOptDlg).btnOK.PerformClick()
+            ElseIf TypeOf f Is InpNameDlg Then
                 CType(f, InpNameDlg).txtName.Text = Answer
                 CType(f, InpNameDlg).btnOK.PerformClick()
             ElseIf f.GetType().Name = "MessageBoxForm" Then
@@ -129,6 +134,23 @@ Public Class LauncherTest
     End Sub
 
     <Fact>
+    Public Sub ViewOptionsAreSavedAndReadAtTheNextStart()
+        ShowFolder = False : DefaultDir = True
+        Link("LinkViewOpt")
+        Assert.Equal("b,a,set", Names())
+        Using again As New frmMain()
+            again.Show()
+            Assert.Equal("b,a,set", String.Join(",", again.ListViewEx.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text)))
+        End Using
+        ShowFolder = True : DefaultDir = False
+        Link("LinkViewOpt")
+        Assert.Equal("b,a,set,v1.2", Names())
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\ExampleSoft\BuildingEditor Professional\Startup")
+            Assert.Equal({"1", ""}, {CStr(key.GetValue("ShowFolder")), CStr(key.GetValue("DefFolder"))})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ErrorPathsShowTheirMessages()
         Assert.Equal({"項目を選択してください"}, Link("LinkRun"))
         Assert.Equal({"項目を選択してください"}, Link("LinkDelete"))
@@ -145,6 +167,7 @@ Public Class LauncherTest
         SetField("strBE52", dir & "\")
         Assert.Equal({"ファイルが見つかりません"}, Link("LinkBldEdit"))
         Assert.Equal({"ファイル wiseupdt.exe が見つかりません"}, Link("LinkUpdate"))
+        Assert.Equal({"ヘルプファイルが見つかりません"}, Link("LinkHelp"))
         Open("/")
         Assert.Equal({"上位のフォルダを表示できません"}, Link("LinkUpperFolder"))
         Open(Path.Combine(dir, "set.zip"))
