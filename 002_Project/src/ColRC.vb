@@ -555,13 +555,14 @@ Module ColRC
 
         datf(46) = pw(0)
         datf(47) = pw(1)
+        dati(18) = 0 : dati(19) = 0
         If f1(15) > pw(0) Then
             datf(46) = f1(15)
-            dati(34) = 1
+            dati(18) = 1
         End If
         If f1(17) > pw(1) Then
-            datf(47) = f1(15)
-            dati(35) = 1
+            datf(47) = f1(17)
+            dati(19) = 1
         End If
         datf(29) = f1(12)
         datf(28) = f1(8)

@@ -480,7 +480,7 @@ Partial Public Class frmMain
         '
         Me.txtDati0.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txtDati0.Location = New System.Drawing.Point(144, 296)
-        Me.txtDati0.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
+        Me.txtDati0.Maximum = New Decimal(New Integer() {999, 0, 0, 0})
         Me.txtDati0.Name = "txtDati0"
         Me.txtDati0.Size = New System.Drawing.Size(44, 20)
         Me.txtDati0.TabIndex = 58
@@ -490,7 +490,7 @@ Partial Public Class frmMain
         '
         Me.txtDati3.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txtDati3.Location = New System.Drawing.Point(216, 296)
-        Me.txtDati3.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
+        Me.txtDati3.Maximum = New Decimal(New Integer() {999, 0, 0, 0})
         Me.txtDati3.Name = "txtDati3"
         Me.txtDati3.Size = New System.Drawing.Size(44, 20)
         Me.txtDati3.TabIndex = 61
@@ -500,7 +500,7 @@ Partial Public Class frmMain
         '
         Me.txtDati6.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txtDati6.Location = New System.Drawing.Point(144, 320)
-        Me.txtDati6.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
+        Me.txtDati6.Maximum = New Decimal(New Integer() {999, 0, 0, 0})
         Me.txtDati6.Name = "txtDati6"
         Me.txtDati6.Size = New System.Drawing.Size(44, 20)
         Me.txtDati6.TabIndex = 62
@@ -510,7 +510,7 @@ Partial Public Class frmMain
         '
         Me.txtDati7.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txtDati7.Location = New System.Drawing.Point(216, 320)
-        Me.txtDati7.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
+        Me.txtDati7.Maximum = New Decimal(New Integer() {999, 0, 0, 0})
         Me.txtDati7.Name = "txtDati7"
         Me.txtDati7.Size = New System.Drawing.Size(44, 20)
         Me.txtDati7.TabIndex = 63

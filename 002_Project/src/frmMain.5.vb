@@ -628,7 +628,7 @@ Partial Public Class frmMain
         If cboMode.SelectedIndex = mode Then Exit Sub
 
         ' The scan below loads every column into the shared arrays, so the edits on screen go to
-        ' col_170 first, and column 1 is loaded again after the scan.
+        ' col_170 first, and column 1 (with none NG, the column shown) is loaded again after the scan.
         get_val()
         i = col_170(datf1, datf2, dati1, dati2, resf1, resf2, ud, title, kei_mat, current)
 
@@ -648,6 +648,7 @@ Partial Public Class frmMain
                 End If
             Next
             If ng_count = 0 Then
+                col_ref(datf1, datf2, dati1, dati2, resf1, resf2, ud, title, kei_mat, current, 0)
                 MsgBox("NG部材はありません", MsgBoxStyle.Information, job_name)
                 cboMode.SelectedIndex = 0
             Else
