@@ -153,7 +153,7 @@ Public Class frmMain
             tt = "1-"
         End If
         LabelDatf(2).Text = tt
-        tt = tt & Trim(kei(dati(16))) & "@" & dati(17)          '縦筋
+        tt = tt & Trim(kei(If(bar_maru(5) = 0, 0, 9) + dati(16))) & "@" & dati(17)          '縦筋
         LabelDatf(3).Text = tt
         LabelDatf(4).Text = Format(10.0 * datf(6), "#####") + " x " + Format(10.0 * datf(7), "#####")
         '横枠材径
@@ -500,6 +500,7 @@ Public Class frmMain
                 End If
             Next i
             If ng_count = 0 Then
+                Call swall_ref(datf, dati, resf, title, kei_mat, current, 0)
                 MsgBox("NG部材はありません", MsgBoxStyle.Information, job_name)
                 cboMode.SelectedIndex = 0
             Else

@@ -830,7 +830,7 @@ Module WallRC
 		' Prints from record pr_data_count on. Returns the next record number when the page is
 		' full, so printing can resume there, or 0 when done.
 		For i = j To counter
-			If swall_ref(datf, dati, resf, title, kei_mat, i) > 0 Then
+			If swall_ref(datf, dati, resf, title, kei_mat, i, 1) > 0 Then
 				'データーチェック計算書の印刷
 				swall_181(g, datf, dati, resf, title, kei_mat) '印刷データー
 				dat(1) = dat(1) + 1
