@@ -10,8 +10,8 @@ cd "$(dirname "$0")"
 export LANG=ja_JP.UTF-8 MONO_IOMAP=all DISPLAY=${DISPLAY:-:99}
 exe=013_Project/src/bin/Debug/Project.exe
 prog=stubs/Programs/bin/Debug/Programs.exe
-[ -f "$exe" ] || dotnet build -v q 013_Project/src/Project.vbproj >/dev/null
-[ -f "$prog" ] || dotnet build -v q stubs/Programs/Programs.vbproj >/dev/null
+dotnet build -v q -nologo 013_Project/src/Project.vbproj >/dev/null
+dotnet build -v q -nologo stubs/Programs/Programs.vbproj >/dev/null
 inst=${TMPDIR:-/tmp}/BuildingEditorPro
 mkdir -p "$inst/BE52/Tools" "$inst/BEW1"
 for f in BE52/BldEdit52.Exe BE52/Tools/BldXml.Exe BE52/Tools/ChartCnv.Exe BEW1/BldEditW.exe; do cp "$prog" "$inst/$f"; done

@@ -8,7 +8,6 @@ cd "$(dirname "$0")"
 n=$1; shift
 [ "$n" = 013 ] && exec ./start-013.sh "$@"   # the launcher: no host, see start-013.sh
 export LANG=ja_JP.UTF-8 MONO_IOMAP=all DISPLAY=${DISPLAY:-:99}
-exe=${n}_Project/src/bin/Debug/Project.exe
-[ -f "$exe" ] || dotnet build -v q ${n}_Project/src/Project.vbproj >/dev/null
-[ -f stubs/Host/bin/Debug/Host.exe ] || dotnet build -v q stubs/Host/Host.vbproj >/dev/null
+dotnet build -v q -nologo ${n}_Project/src/Project.vbproj >/dev/null   # incremental: only what changed
+dotnet build -v q -nologo stubs/Host/Host.vbproj >/dev/null
 exec mono stubs/Host/bin/Debug/Host.exe "$n" "stubs/samples/$n.txt" "$@"
