@@ -24,6 +24,7 @@ Public Module Host
             Case "010" : header = 0 : Return 3
             Case "011" : header = 5 : Return 7
             Case "012" : header = 2 : Return 12
+            Case "014" : header = 2 : Return 9
             Case "015" : header = 3 : Return 6
             Case "016" : header = 1 : Return 7
         End Select
