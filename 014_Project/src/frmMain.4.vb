@@ -370,8 +370,6 @@ Partial Public Class frmMain
 
         PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
         PrintDocument1.DocumentName = job_name
-        ' Under Mono a preview leaves its preview controller on the document; print to the printer.
-        PrintDocument1.PrintController = New StandardPrintController
         PrintDocument1.Print()
     End Sub
 
