@@ -94,6 +94,9 @@ Module ColS
         ' calc_stat 0 only converts the exchange text into the work file; no window is shown.
         If calc_stat = 0 Then
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
+            ' The file is made Count records long first, so that a member the import rejects, the
+            ' last one too, keeps a blank slot for the viewer.
+            If counter > 0 Then FilePut(1, CByte(0), counter * datsize)
             counter = Base_import()
         ElseIf calc_stat = 1 Then
             ' Quits when another process with the same name is already running, before opening the
@@ -908,7 +911,7 @@ Module ColS
             If dir = 0 Then
                 ' X方向
                 ix = b * ax * (d - ax) + hb * hb * t / 4 + 0.4292 * ay * ay * (hb - 0.4467 * ay)
-                p = 2 * ax + t * hb
+                p = 2 * b * ax + t * hb
                 nu = p * ft
                 base_i = t * hb
                 n(4) = nu
@@ -917,7 +920,7 @@ Module ColS
             Else
                 ' Y方向
                 ix = b * b * ax / 2 + hb * t * t + 0.4292 * ay * ay * (t + 0.4467 * ay)
-                p = 2 * ax + t * hb
+                p = 2 * b * ax + t * hb
                 nu = p * ft
                 base_i = t * hb
                 n(4) = nu

@@ -86,6 +86,9 @@ Module ColRC
         ' 3 use fixed temp paths and delete any old work file before opening it.
         If calc_stat = 0 Then
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
+            ' The file is made Count records long first, so that a member the import rejects, the
+            ' last one too, keeps a blank slot for the viewer.
+            If counter > 0 Then FilePut(1, CByte(0), counter * datsize)
             counter = col_import()           '/* 数式計算を行う */
         ElseIf calc_stat = 1 Then
             ' A second running copy quits before it opens FilWrk.

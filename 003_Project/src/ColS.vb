@@ -73,6 +73,9 @@ Module ColS
         ' without opening it.
         If calc_stat = 0 Then
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
+            ' The file is made Count records long first, so that a member the import rejects, the
+            ' last one too, keeps a blank slot for the viewer.
+            If counter > 0 Then FilePut(1, CByte(0), counter * datsize)
             counter = col_import()
         ElseIf calc_stat = 1 Then
             pName = System.Diagnostics.Process.GetCurrentProcess.ProcessName

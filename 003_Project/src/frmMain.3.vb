@@ -128,6 +128,8 @@ Partial Public Class frmMain
             LabelMLR.Text = "MS"
             LabelQLR.Text = "QS"
             LabelChoki.Text = "短期" & vbLf & "検定比"
+            LabelFc.Text = "fc （短期）"
+            LabelFb.Text = "fb （短期）"
 
             For n = 12 To 28
                 lblResf(n).Visible = False

@@ -36,6 +36,9 @@ Module BeamS
         ext_def()
         If calc_stat = 0 Then
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
+            ' The file is made Count records long first, so that a member the import rejects, the
+            ' last one too, keeps a blank slot for the viewer.
+            If counter > 0 Then FilePut(1, CByte(0), counter * datsize)
             counter = beam_import()
         ElseIf calc_stat = 1 Then
             Dim appname As String

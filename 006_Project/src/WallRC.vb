@@ -49,6 +49,9 @@ Module WallRC
 
         If calc_stat = 0 Then
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
+            ' The file is made Count records long first, so that a member the import rejects, the
+            ' last one too, keeps a blank slot for the viewer.
+            If counter > 0 Then FilePut(1, CByte(0), counter * datsize)
             counter = swall_import()
         ElseIf calc_stat = 1 Then
             Dim myProcessName As String = System.Diagnostics.Process.GetCurrentProcess.ProcessName

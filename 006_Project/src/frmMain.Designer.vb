@@ -1069,7 +1069,7 @@ Partial Class frmMain
         '
         Me.txtDati.Location = New System.Drawing.Point(136, 60)
         Me.txtDati.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
-        Me.txtDati.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.txtDati.Minimum = New Decimal(New Integer() {0, 0, 0, 0})
         Me.txtDati.Name = "txtDati"
         Me.txtDati.Size = New System.Drawing.Size(44, 19)
         Me.txtDati.TabIndex = 49

@@ -154,7 +154,7 @@ Public Class frmMain
 
         ' 曲げ補強筋と配筋
         frm_act = 1
-        ' NumericUpDown accepts only 1 to 9. A dati(4) outside that range throws when assigned.
+        ' NumericUpDown accepts only 0 to 9. A dati(4) outside that range throws when assigned.
         txtDati.Value = dati(4)
         ' This indexes the 11 bar_d_c entries added in Load, so dati(5) must be 0 to 10.
         cboBar1.SelectedIndex = dati(5)

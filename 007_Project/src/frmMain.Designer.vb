@@ -1483,7 +1483,7 @@ Partial Class frmMain
         '
         Me.txtBar3.Location = New System.Drawing.Point(196, 106)
         Me.txtBar3.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
-        Me.txtBar3.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.txtBar3.Minimum = New Decimal(New Integer() {0, 0, 0, 0})
         Me.txtBar3.Name = "txtBar3"
         Me.txtBar3.Size = New System.Drawing.Size(48, 19)
         Me.txtBar3.TabIndex = 57
@@ -1575,7 +1575,7 @@ Partial Class frmMain
         '
         Me.txtBar2.Location = New System.Drawing.Point(140, 106)
         Me.txtBar2.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
-        Me.txtBar2.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.txtBar2.Minimum = New Decimal(New Integer() {0, 0, 0, 0})
         Me.txtBar2.Name = "txtBar2"
         Me.txtBar2.Size = New System.Drawing.Size(48, 19)
         Me.txtBar2.TabIndex = 55
@@ -1656,7 +1656,7 @@ Partial Class frmMain
         '
         Me.txtBar1.Location = New System.Drawing.Point(84, 106)
         Me.txtBar1.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
-        Me.txtBar1.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.txtBar1.Minimum = New Decimal(New Integer() {0, 0, 0, 0})
         Me.txtBar1.Name = "txtBar1"
         Me.txtBar1.Size = New System.Drawing.Size(48, 19)
         Me.txtBar1.TabIndex = 49

@@ -48,6 +48,9 @@ Module BeamRC
             ' File number 1 is the work file used by every FilePut and FileGet in this module. It
             ' stays open through import and the form and is closed at the end of Main.
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
+            ' The file is made Count records long first, so that a member the import rejects, the
+            ' last one too, keeps a blank slot for the viewer.
+            If counter > 0 Then FilePut(1, CByte(0), counter * datsize)
             counter = beam_import()
         ElseIf calc_stat = 1 Then
             path = System.Diagnostics.Process.GetCurrentProcess.ProcessName

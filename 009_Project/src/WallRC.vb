@@ -76,6 +76,9 @@ Module WallRC
 			Select Case calc_stat
 				Case 0
 					FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
+					' The file is made Count records long first, so that a member the import rejects, the
+					' last one too, keeps a blank slot for the viewer.
+					If counter > 0 Then FilePut(1, CByte(0), counter * datsize)
 					counter = swall_import()
 				Case 1
 					Dim BaseName As String = System.Diagnostics.Process.GetCurrentProcess.ProcessName

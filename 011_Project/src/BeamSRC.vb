@@ -71,6 +71,9 @@ Module BeamSRC
         ' imports a fixed file and opens the form, 3 opens the form on the fixed work file.
         If Project.calc_stat = 0 Then       'インポート
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
+            ' The file is made Count records long first, so that a member the import rejects, the
+            ' last one too, keeps a blank slot for the viewer.
+            If counter > 0 Then FilePut(1, CByte(0), counter * datsize)
             counter = beam_import()
         ElseIf Project.calc_stat = 1 Then   '通常入力
             ' Only one copy may run in input mode. A second copy exits before opening the work

@@ -51,6 +51,9 @@ Module WallSRC
         '計算実行中の制御を行う変数などのセット
         If calc_stat = 0 Then '普通の計算表起動時
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
+            ' The file is made Count records long first, so that a member the import rejects, the
+            ' last one too, keeps a blank slot for the viewer.
+            If counter > 0 Then FilePut(1, CByte(0), counter * datsize)
             counter = swall_import()
         ElseIf calc_stat = 1 Then
             strName = System.Diagnostics.Process.GetCurrentProcess.ProcessName

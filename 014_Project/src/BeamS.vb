@@ -1,7 +1,7 @@
 ''' <summary>
 ''' 梁の設計(S)：風荷重時. Imports the host's export, checks every steel beam for the long-term
-''' case and for the long-term case plus each of the four wind cases X+, X-, Y+, Y-, keeps one
-''' record a member in the work file and prints the results. Forces arrive in kN and kN·m and are
+''' forces plus each of the four wind cases X+, X-, Y+, Y-, keeps one record a member in the work
+''' file and prints the results. Forces arrive in kN and kN·m and are
 ''' checked in t and t·m (kn_to_t); section properties, fb and grade names come from ModS.
 ''' </summary>
 Module BeamS
@@ -21,7 +21,7 @@ Module BeamS
     ' take the left-end, centre and right-end fb) and of each shear position among the five.
     Private ReadOnly FB_POS() As Integer = {0, 0, 1, 2, 2}
     Private ReadOnly Q_POS() As Integer = {0, 1, 3, 4}
-    Private ReadOnly CASE_NAME() As String = {"長期", "X+", "X-", "Y+", "Y-"}
+    Private ReadOnly CASE_NAME() As String = {"X+", "X-", "Y+", "Y-"}
 
     Sub Main()
 
@@ -35,6 +35,9 @@ Module BeamS
         ext_def()
         If calc_stat = 0 Then
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
+            ' The file is made Count records long first, so that a member the import rejects, the
+            ' last one too, keeps a blank slot for the viewer.
+            If counter > 0 Then FilePut(1, CByte(0), counter * datsize)
             counter = beam_import()
         ElseIf calc_stat = 1 Then
             Dim appname As String = System.Diagnostics.Process.GetCurrentProcess().ProcessName
@@ -61,7 +64,7 @@ Module BeamS
         datsize = DATA_BYTE
         new_fb = 1
         pr_xw = 76
-        pr_yw = 31
+        pr_yw = 26
 
     End Sub
 
@@ -263,14 +266,13 @@ Module BeamS
 
     End Function
     ''' <summary>
-    ''' Checks one member for five load cases: 0 long-term, 1-4 long-term plus wind X+, X-, Y+, Y-.
+    ''' Checks one member for four load cases: long-term plus wind X+, X-, Y+, Y-.
     ''' Rejects bad input with a message and return 0. resf holds, for wind case i = 0-3, bending
     ''' ratios at the left end, left joint, centre, right joint, right end in 9i + 0..4 and shear
-    ''' ratios at the left end, left joint, right joint, right end in 9i + 5..8; long-term fb at the
-    ''' left end, centre, right end in 36-38; short-term fb of case i in 39 + 3i + 0..2; the
-    ''' long-term ratios in 51-59 (as one case block); Ze at the five positions in 60-64; and, for
-    ''' case c = 0-4, M at the five positions (t·m) in 65 + 9c + 0..4 and Q at the four shear
-    ''' positions (t) in 65 + 9c + 5..8. err_index(0) counts bending ratios above 1, err_index(1)
+    ''' ratios at the left end, left joint, right joint, right end in 9i + 5..8; short-term fb of
+    ''' case i at the left end, centre, right end in 39 + 3i + 0..2; Ze at the five positions in
+    ''' 60-64; and M at the five positions (t·m) in 65 + 9i + 0..4 and Q at the four shear
+    ''' positions (t) in 65 + 9i + 5..8. err_index(0) counts bending ratios above 1, err_index(1)
     ''' shear ratios.
     ''' </summary>
     Public Function beam_150(ByRef datf10 As Single(), ByRef datf2 As Single(,), ByRef dati As Integer(), ByRef opt As Integer(), _
@@ -385,10 +387,10 @@ Module BeamS
         Next p
 
         hp_ai(sc, cc)
-        For cs = 0 To 4
+        ' Short-term allowables are 1.5 times the long-term ones.
+        sf = 1.5
+        For cs = 1 To 4
             beam_151(datf, dati, cs, m, q, alf, mue)
-            ' Short-term allowables are 1.5 times the long-term ones.
-            If cs = 0 Then sf = 1 Else sf = 1.5
             ' fb at the left end, centre and right end, lb = datf(3..5), C and M2/M1 from this
             ' case's moments. An end takes the lesser of its own section's fb and the centre
             ' section's over the same lb when both sections are of one grade.
@@ -407,16 +409,12 @@ Module BeamS
                         If f < fb(ii) Then fb(ii) = f
                     End If
                 End If
-                If cs = 0 Then
-                    resf(36 + ii) = fb(ii)
-                Else
-                    resf(39 + 3 * (cs - 1) + ii) = sf * fb(ii)
-                End If
+                resf(39 + 3 * (cs - 1) + ii) = sf * fb(ii)
             Next ii
 
-            If cs = 0 Then base = 51 Else base = 9 * (cs - 1)
+            base = 9 * (cs - 1)
             For p = 0 To 4
-                resf(65 + 9 * cs + p) = m(p)
+                resf(65 + base + p) = m(p)
                 If ze(p) > EP Then
                     f = sf * fb(FB_POS(p))
                     ' At a joint of a centre section of another grade, fb scales by the grades'
@@ -432,7 +430,7 @@ Module BeamS
             ' Allowable shear F/1.5/√3, the centre grade's at the joints.
             For j = 0 To 3
                 p = Q_POS(j)
-                resf(65 + 9 * cs + 5 + j) = q(j)
+                resf(65 + base + 5 + j) = q(j)
                 If aw(p) > EP Then
                     If (p Mod 2) = 1 Then
                         fs = sf * stl_f(opt(5)) / 1.5 / 1.73205
@@ -464,7 +462,7 @@ Module BeamS
 
     End Function
     ''' <summary>
-    ''' Forces of load case cs (0 long-term, 1-4 long-term plus wind X+, X-, Y+, Y-) in t·m and t:
+    ''' Forces of load case cs (1-4: long-term plus wind X+, X-, Y+, Y-) in t·m and t:
     ''' m at the left end, left joint, centre, right joint, right end (ends hogging positive, the
     ''' centre as -M so one parabola runs through all three), q at the left end, left joint, right
     ''' joint, right end; alf(0), alf(1) the fb factor C and mue the moment ratio at lb from the left
@@ -482,14 +480,12 @@ Module BeamS
         mr = datf(8)
         ql = datf(11)
         qr = datf(12)
-        If cs > 0 Then
-            j = 11 + 5 * cs
-            ml = ml + datf(j)
-            mc = mc + datf(j + 1)
-            mr = mr + datf(j + 2)
-            ql = ql + datf(j + 3)
-            qr = qr + datf(j + 4)
-        End If
+        j = 11 + 5 * cs
+        ml = ml + datf(j)
+        mc = mc + datf(j + 1)
+        mr = mr + datf(j + 2)
+        ql = ql + datf(j + 3)
+        qr = qr + datf(j + 4)
         aa = (2 * (mr - ml) + 4 * (mc + ml)) / l / l
         bb = (-4 * mc - 3 * ml - mr) / l
         m(0) = ml
@@ -620,20 +616,16 @@ Module BeamS
         pr_print4(g, Font1, 4, 2, "Ze", 14, line(0), 27, line(1), 40, line(2))
         pr_print2(g, Font1, 4, 53, line(3), 66, line(4))
 
-        For cs = 0 To 4
-            y = 5 + 5 * cs
-            If cs = 0 Then base = 51 Else base = 9 * (cs - 1)
+        For cs = 1 To 4
+            base = 9 * (cs - 1)
+            y = 5 + 5 * (cs - 1)
             For j = 0 To 4
-                line(j) = beam_182(t_to_kn(resf(65 + 9 * cs + j)))
+                line(j) = beam_182(t_to_kn(resf(65 + base + j)))
             Next j
-            pr_print4(g, Font1, y, 1, CASE_NAME(cs), 7, "M", 11, line(0), 24, line(1))
+            pr_print4(g, Font1, y, 1, CASE_NAME(cs - 1), 7, "M", 11, line(0), 24, line(1))
             pr_print3(g, Font1, y, 37, line(2), 50, line(3), 63, line(4))
             For j = 0 To 4
-                If cs = 0 Then
-                    line(j) = num_out_f(resf(36 + FB_POS(j)))
-                Else
-                    line(j) = num_out_f(resf(39 + 3 * (cs - 1) + FB_POS(j)))
-                End If
+                line(j) = num_out_f(resf(39 + 3 * (cs - 1) + FB_POS(j)))
                 num_out_22(datf1(3 + FB_POS(j)), mayr)
                 line(j) = line(j) & " " & mayr
             Next j
@@ -645,7 +637,7 @@ Module BeamS
             pr_print4(g, Font1, y + 2, 1, "(検定比)", 11, line(0), 24, line(1), 37, line(2))
             pr_print2(g, Font1, y + 2, 50, line(3), 63, line(4))
             For j = 0 To 3
-                line(j) = beam_182(t_to_kn(resf(65 + 9 * cs + 5 + j)))
+                line(j) = beam_182(t_to_kn(resf(65 + base + 5 + j)))
             Next j
             pr_print3(g, Font1, y + 3, 7, "Q", 11, line(0), 24, line(1))
             pr_print2(g, Font1, y + 3, 50, line(2), 63, line(3))
@@ -658,12 +650,12 @@ Module BeamS
         pr_box(g, 0, line_h, pr_xw * chrx, (pr_yw - 1) * line_h, 1)
         pr_line(g, 11 * chrx, 3 * line_h, pr_xw * chrx, 3 * line_h, 0, 1)
         pr_line(g, 0, 4 * line_h, pr_xw * chrx, 4 * line_h, 0, 1)
-        For i = 5 To 25 Step 5
+        For i = 5 To 20 Step 5
             pr_line(g, 0, i * line_h, pr_xw * chrx, i * line_h, 0, 1)
         Next
-        pr_line(g, 11 * chrx, line_h, 11 * chrx, 30 * line_h, 0, 1)
+        pr_line(g, 11 * chrx, line_h, 11 * chrx, 25 * line_h, 0, 1)
         For i = 0 To 3
-            pr_line(g, (24 + 13 * i) * chrx, 3 * line_h, (24 + 13 * i) * chrx, 30 * line_h, 0, 1)
+            pr_line(g, (24 + 13 * i) * chrx, 3 * line_h, (24 + 13 * i) * chrx, 25 * line_h, 0, 1)
         Next
 
     End Sub

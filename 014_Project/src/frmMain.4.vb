@@ -420,6 +420,7 @@ Partial Public Class frmMain
             Next
 
             If ng_count = 0 Then
+                beam_ref(datf1, datf2, dati, opt, resf, title, l_name, r_name, current, 0)
                 MsgBox("NG部材はありません", MsgBoxStyle.Information + MsgBoxStyle.OKOnly, job_name)
                 cboMode.SelectedIndex = 0
             Else

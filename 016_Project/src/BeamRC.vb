@@ -66,6 +66,9 @@ Module BeamRC
         If calc_stat = 0 Then
             ' panel_170 writes through file number 1, so the work file must be open before import.
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
+            ' The file is made Count records long first, so that a member the import rejects, the
+            ' last one too, keeps a blank slot for the viewer.
+            If counter > 0 Then FilePut(1, CByte(0), counter * datsize)
             counter = panel_import()
         ElseIf calc_stat = 1 Then
             strErr = System.Diagnostics.Process.GetCurrentProcess.ProcessName

@@ -27,6 +27,9 @@ Public Class ColSTest
         Assert.Equal("C1-A1", title)
         Assert.Equal(74.29, resf1(1), 2)
         Assert.Equal(56.57, resf1(11), 2)
+        ' The column curve ends at the squash load of the H-300x300x10x15 (SS400), 2 × 30 × 1.5 +
+        ' 1 × 27 = 117 cm².
+        Assert.Equal(117 * 23.5, resf1(41), 0)
     End Sub
 
     ' An H with strong axis Y takes the X pair for Y (all five points: 80 - 80·40/700 = 75.43)

@@ -24,4 +24,10 @@ Public Class ImportTest
         End Try
     End Sub
 
+    <Fact>
+    Public Sub EveryMemberTheHostCountsHasASlotThoughNoRecordIsWritten()
+        Dim work As String = ImportSample("008", "Count=3")
+        Assert.Equal(3 * BeamRC.DATA_BYTE, CInt(New System.IO.FileInfo(work).Length))
+    End Sub
+
 End Class

@@ -42,11 +42,15 @@ Public Class CheckTest
         Assert.Equal(0.07412, resf(18), 3)
         Assert.Equal(0.1853, resf(20), 3)
         Assert.Equal(0.29648, resf(22), 3)
-        ' Long-term against F/1.5, and the short-term fb shown.
-        Assert.Equal(0.27795, resf(51), 3)
-        Assert.Equal(0.16628, resf(56), 3)
+        ' The short-term fb shown.
         Assert.Equal(2.35, resf(39), 3)
         Assert.Equal(0, err_index(0) + err_index(1))
+        ' Long-term 190 alone would exceed F/1.5 (1.06); only the four wind cases are checked, and
+        ' X- (250) stays within the short-term fb.
+        datf1(6) = 190
+        BeamS.beam_150(datf1, datf2, dati, opt, resf)
+        Assert.Equal(0.92649, resf(9), 3)
+        Assert.Equal(0, err_index(0))
     End Sub
 
     <Fact>
