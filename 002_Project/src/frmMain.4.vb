@@ -484,7 +484,7 @@ Partial Public Class frmMain
         Me.txtDati0.Name = "txtDati0"
         Me.txtDati0.Size = New System.Drawing.Size(44, 20)
         Me.txtDati0.TabIndex = 58
-        Me.txtDati0.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati0.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati3
         '
@@ -494,7 +494,7 @@ Partial Public Class frmMain
         Me.txtDati3.Name = "txtDati3"
         Me.txtDati3.Size = New System.Drawing.Size(44, 20)
         Me.txtDati3.TabIndex = 61
-        Me.txtDati3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati3.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati6
         '
@@ -504,7 +504,7 @@ Partial Public Class frmMain
         Me.txtDati6.Name = "txtDati6"
         Me.txtDati6.Size = New System.Drawing.Size(44, 20)
         Me.txtDati6.TabIndex = 62
-        Me.txtDati6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati6.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati7
         '
@@ -514,7 +514,7 @@ Partial Public Class frmMain
         Me.txtDati7.Name = "txtDati7"
         Me.txtDati7.Size = New System.Drawing.Size(44, 20)
         Me.txtDati7.TabIndex = 63
-        Me.txtDati7.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati7.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label15
         '
@@ -550,7 +550,7 @@ Partial Public Class frmMain
         Me.txtDati1.Name = "txtDati1"
         Me.txtDati1.Size = New System.Drawing.Size(36, 20)
         Me.txtDati1.TabIndex = 74
-        Me.txtDati1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati1.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.txtDati1.Value = New Decimal(New Integer() {2, 0, 0, 0})
         '
         'txtDati2
@@ -561,7 +561,7 @@ Partial Public Class frmMain
         Me.txtDati2.Name = "txtDati2"
         Me.txtDati2.Size = New System.Drawing.Size(52, 20)
         Me.txtDati2.TabIndex = 75
-        Me.txtDati2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati2.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati4
         '
@@ -571,7 +571,7 @@ Partial Public Class frmMain
         Me.txtDati4.Name = "txtDati4"
         Me.txtDati4.Size = New System.Drawing.Size(36, 20)
         Me.txtDati4.TabIndex = 76
-        Me.txtDati4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati4.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.txtDati4.Value = New Decimal(New Integer() {2, 0, 0, 0})
         '
         'txtDati5
@@ -582,7 +582,7 @@ Partial Public Class frmMain
         Me.txtDati5.Name = "txtDati5"
         Me.txtDati5.Size = New System.Drawing.Size(56, 20)
         Me.txtDati5.TabIndex = 77
-        Me.txtDati5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati5.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label11
         '

@@ -191,7 +191,7 @@ Partial Class frmMain
         Me.LinkUpdate.TabIndex = 1
         Me.LinkUpdate.TabStop = True
         Me.LinkUpdate.Text = "プログラムの更新"
-        Me.LinkUpdate.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.LinkUpdate.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'FolderBrowserDialog1
         '
@@ -291,7 +291,7 @@ Partial Class frmMain
         Me.LinkBldEditW.TabIndex = 0
         Me.LinkBldEditW.TabStop = True
         Me.LinkBldEditW.Text = "Building Editor/W Ver.1.1 （壁式構造版）を起動する"
-        Me.LinkBldEditW.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.LinkBldEditW.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'LinkChartCnv
         '
@@ -306,7 +306,7 @@ Partial Class frmMain
         Me.LinkChartCnv.TabIndex = 2
         Me.LinkChartCnv.TabStop = True
         Me.LinkChartCnv.Text = "Building Editor のデータを「チャート」のデータに変換する"
-        Me.LinkChartCnv.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.LinkChartCnv.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'LinkBldXml
         '
@@ -321,7 +321,7 @@ Partial Class frmMain
         Me.LinkBldXml.TabIndex = 1
         Me.LinkBldXml.TabStop = True
         Me.LinkBldXml.Text = "Building Editor のデータを XML 文書に変換する"
-        Me.LinkBldXml.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.LinkBldXml.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'LinkBldEdit
         '
@@ -336,7 +336,7 @@ Partial Class frmMain
         Me.LinkBldEdit.TabIndex = 0
         Me.LinkBldEdit.TabStop = True
         Me.LinkBldEdit.Text = "Building Editor Ver.5.2 を起動する"
-        Me.LinkBldEdit.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.LinkBldEdit.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'TabPageEx
         '
@@ -384,7 +384,7 @@ Partial Class frmMain
         Me.LinkRefreshEx.TabIndex = 4
         Me.LinkRefreshEx.TabStop = True
         Me.LinkRefreshEx.Text = "リストの更新"
-        Me.LinkRefreshEx.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.LinkRefreshEx.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'LinkViewOpt
         '
@@ -398,7 +398,7 @@ Partial Class frmMain
         Me.LinkViewOpt.TabIndex = 5
         Me.LinkViewOpt.TabStop = True
         Me.LinkViewOpt.Text = "表示設定"
-        Me.LinkViewOpt.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.LinkViewOpt.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'LinkUpperFolder
         '
@@ -412,7 +412,7 @@ Partial Class frmMain
         Me.LinkUpperFolder.TabIndex = 3
         Me.LinkUpperFolder.TabStop = True
         Me.LinkUpperFolder.Text = "一つ上のフォルダ"
-        Me.LinkUpperFolder.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.LinkUpperFolder.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'LinkNewFolder
         '
@@ -426,7 +426,7 @@ Partial Class frmMain
         Me.LinkNewFolder.TabIndex = 2
         Me.LinkNewFolder.TabStop = True
         Me.LinkNewFolder.Text = "フォルダの変更"
-        Me.LinkNewFolder.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.LinkNewFolder.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'LabelExDir
         '
@@ -667,7 +667,7 @@ Partial Class frmMain
         Me.LinkTutrial2.TabIndex = 1
         Me.LinkTutrial2.TabStop = True
         Me.LinkTutrial2.Text = "BuildingEditor/W の例題を見る"
-        Me.LinkTutrial2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.LinkTutrial2.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'LinkTutrial1
         '
@@ -681,7 +681,7 @@ Partial Class frmMain
         Me.LinkTutrial1.TabIndex = 0
         Me.LinkTutrial1.TabStop = True
         Me.LinkTutrial1.Text = "BuildingEditor Ver.5.2 の例題を見る"
-        Me.LinkTutrial1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.LinkTutrial1.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'GroupBox5
         '
@@ -707,7 +707,7 @@ Partial Class frmMain
         Me.LinkHistory2.TabIndex = 17
         Me.LinkHistory2.TabStop = True
         Me.LinkHistory2.Text = "Building Editor/W の更新履歴を見る"
-        Me.LinkHistory2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.LinkHistory2.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'LinkHistory1
         '
@@ -721,7 +721,7 @@ Partial Class frmMain
         Me.LinkHistory1.TabIndex = 13
         Me.LinkHistory1.TabStop = True
         Me.LinkHistory1.Text = "BuildingEditor Ver.5.2 の更新履歴を見る"
-        Me.LinkHistory1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.LinkHistory1.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'LinkInfo1
         '
@@ -735,7 +735,7 @@ Partial Class frmMain
         Me.LinkInfo1.TabIndex = 12
         Me.LinkInfo1.TabStop = True
         Me.LinkInfo1.Text = "補足説明を見る"
-        Me.LinkInfo1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.LinkInfo1.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'GroupBox4
         '
@@ -760,7 +760,7 @@ Partial Class frmMain
         Me.LinkManual2.TabIndex = 19
         Me.LinkManual2.TabStop = True
         Me.LinkManual2.Text = "BuildingEditor/W のマニュアルを見る"
-        Me.LinkManual2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.LinkManual2.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'LinkManual1
         '
@@ -774,7 +774,7 @@ Partial Class frmMain
         Me.LinkManual1.TabIndex = 18
         Me.LinkManual1.TabStop = True
         Me.LinkManual1.Text = "BuildingEditor Ver.5.2 のマニュアルを見る "
-        Me.LinkManual1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.LinkManual1.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'Label4
         '
@@ -810,7 +810,7 @@ Partial Class frmMain
         Me.LinkHelp.TabIndex = 2
         Me.LinkHelp.TabStop = True
         Me.LinkHelp.Text = "ヘルプ"
-        Me.LinkHelp.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.LinkHelp.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'SaveFileDialog1
         '

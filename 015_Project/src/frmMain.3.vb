@@ -326,7 +326,7 @@ Partial Public Class frmMain
         Me.txtDati12.Name = "txtDati12"
         Me.txtDati12.Size = New System.Drawing.Size(36, 20)
         Me.txtDati12.TabIndex = 66
-        Me.txtDati12.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati12.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati13
         '
@@ -336,7 +336,7 @@ Partial Public Class frmMain
         Me.txtDati13.Name = "txtDati13"
         Me.txtDati13.Size = New System.Drawing.Size(36, 20)
         Me.txtDati13.TabIndex = 67
-        Me.txtDati13.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati13.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati14
         '
@@ -346,7 +346,7 @@ Partial Public Class frmMain
         Me.txtDati14.Name = "txtDati14"
         Me.txtDati14.Size = New System.Drawing.Size(36, 20)
         Me.txtDati14.TabIndex = 68
-        Me.txtDati14.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati14.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati15
         '
@@ -356,7 +356,7 @@ Partial Public Class frmMain
         Me.txtDati15.Name = "txtDati15"
         Me.txtDati15.Size = New System.Drawing.Size(36, 20)
         Me.txtDati15.TabIndex = 69
-        Me.txtDati15.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati15.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label29
         '
@@ -384,7 +384,7 @@ Partial Public Class frmMain
         Me.txtDati16.Name = "txtDati16"
         Me.txtDati16.Size = New System.Drawing.Size(32, 20)
         Me.txtDati16.TabIndex = 78
-        Me.txtDati16.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati16.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.txtDati16.Value = New Decimal(New Integer() {2, 0, 0, 0})
         '
         'txtDati17
@@ -395,7 +395,7 @@ Partial Public Class frmMain
         Me.txtDati17.Name = "txtDati17"
         Me.txtDati17.Size = New System.Drawing.Size(44, 20)
         Me.txtDati17.TabIndex = 79
-        Me.txtDati17.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati17.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label28
         '
@@ -557,7 +557,7 @@ Partial Public Class frmMain
         Me.txtDati0.Name = "txtDati0"
         Me.txtDati0.Size = New System.Drawing.Size(36, 20)
         Me.txtDati0.TabIndex = 58
-        Me.txtDati0.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati0.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati1
         '
@@ -567,7 +567,7 @@ Partial Public Class frmMain
         Me.txtDati1.Name = "txtDati1"
         Me.txtDati1.Size = New System.Drawing.Size(36, 20)
         Me.txtDati1.TabIndex = 59
-        Me.txtDati1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati1.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati2
         '
@@ -577,7 +577,7 @@ Partial Public Class frmMain
         Me.txtDati2.Name = "txtDati2"
         Me.txtDati2.Size = New System.Drawing.Size(36, 20)
         Me.txtDati2.TabIndex = 60
-        Me.txtDati2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati2.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati3
         '
@@ -587,7 +587,7 @@ Partial Public Class frmMain
         Me.txtDati3.Name = "txtDati3"
         Me.txtDati3.Size = New System.Drawing.Size(36, 20)
         Me.txtDati3.TabIndex = 61
-        Me.txtDati3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati3.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati6
         '
@@ -597,7 +597,7 @@ Partial Public Class frmMain
         Me.txtDati6.Name = "txtDati6"
         Me.txtDati6.Size = New System.Drawing.Size(36, 20)
         Me.txtDati6.TabIndex = 62
-        Me.txtDati6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati6.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati7
         '
@@ -607,7 +607,7 @@ Partial Public Class frmMain
         Me.txtDati7.Name = "txtDati7"
         Me.txtDati7.Size = New System.Drawing.Size(36, 20)
         Me.txtDati7.TabIndex = 63
-        Me.txtDati7.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati7.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati8
         '
@@ -617,7 +617,7 @@ Partial Public Class frmMain
         Me.txtDati8.Name = "txtDati8"
         Me.txtDati8.Size = New System.Drawing.Size(36, 20)
         Me.txtDati8.TabIndex = 64
-        Me.txtDati8.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati8.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati9
         '
@@ -627,7 +627,7 @@ Partial Public Class frmMain
         Me.txtDati9.Name = "txtDati9"
         Me.txtDati9.Size = New System.Drawing.Size(36, 20)
         Me.txtDati9.TabIndex = 65
-        Me.txtDati9.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati9.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label21
         '
@@ -681,7 +681,7 @@ Partial Public Class frmMain
         Me.txtDati4.Name = "txtDati4"
         Me.txtDati4.Size = New System.Drawing.Size(32, 20)
         Me.txtDati4.TabIndex = 74
-        Me.txtDati4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati4.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.txtDati4.Value = New Decimal(New Integer() {2, 0, 0, 0})
         '
         'txtDati5
@@ -692,7 +692,7 @@ Partial Public Class frmMain
         Me.txtDati5.Name = "txtDati5"
         Me.txtDati5.Size = New System.Drawing.Size(44, 20)
         Me.txtDati5.TabIndex = 75
-        Me.txtDati5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati5.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati10
         '
@@ -702,7 +702,7 @@ Partial Public Class frmMain
         Me.txtDati10.Name = "txtDati10"
         Me.txtDati10.Size = New System.Drawing.Size(32, 20)
         Me.txtDati10.TabIndex = 76
-        Me.txtDati10.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati10.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.txtDati10.Value = New Decimal(New Integer() {2, 0, 0, 0})
         '
         'txtDati11
@@ -713,7 +713,7 @@ Partial Public Class frmMain
         Me.txtDati11.Name = "txtDati11"
         Me.txtDati11.Size = New System.Drawing.Size(44, 20)
         Me.txtDati11.TabIndex = 77
-        Me.txtDati11.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati11.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label11
         '
