@@ -68,7 +68,7 @@ Public Class frmMain
     ''' This is the current folder of the data list. It can also be the path of a .zip file, and
     ''' QueryZip then treats the list as that archive's contents. Empty means no folder is shown.
     ''' </summary>
-    Private strExDir As String
+    Private strExDir As String = ""
     Private strDefaultExDir As String
     ''' <summary>
     ''' These are parallel lists: entry i of strExIndex, strExName and strExTime describes the same
@@ -1095,8 +1095,8 @@ Public Class frmMain
             Else
 
                 ' Inside an archive the rename goes through a temporary file, and both names carry
-                ' the extension.
-                RenameZipFile(ListViewEx.Items.Item(nIndex).SubItems(1).Text & strExt, strName & strExt)
+                ' the extension; a name left empty stays empty, so that RenameZipFile refuses it.
+                RenameZipFile(ListViewEx.Items.Item(nIndex).SubItems(1).Text & strExt, If(strName = "", "", strName & strExt))
 
             End If
 

@@ -2,7 +2,8 @@
 ' and FO_MOVE, FO_COPY, FO_DELETE), which no machine here has. Like the shell it deletes, copies or
 ' moves the files of the NUL-separated list pFrom, into the folder named first in pTo; it asks
 ' before a delete and before replacing a file unless fFlags holds FOF_NOCONFIRMATION (&H10), shows
-' an error as the shell does and returns non-zero then. The delete is for good: there is no
+' an error as the shell does and returns non-zero then. A file copied or moved onto itself is left
+' as it is, with a message and fAnyOperationsAborted. The delete is for good: there is no
 ' Recycle Bin here. Paths may be joined with "\" as on Windows.
 Imports System.IO
 
@@ -49,6 +50,12 @@ Friend NotInheritable Class NativeMethods
                     File.Delete(strFrom)
                 Else
                     Dim strTo As String = Path.Combine(Native(lpFileOp.pTo.Split(vbNullChar)(0)), Path.GetFileName(strFrom))
+                    If Path.GetFullPath(strTo) = Path.GetFullPath(strFrom) Then
+                        MsgBox("'" & Path.GetFileName(strTo) & "' を" & If(lpFileOp.wFunc = FO_MOVE, "移動", "コピー") &
+                               "できません: 元と先のファイル名が同じです。", MsgBoxStyle.Critical, "エラー")
+                        lpFileOp.fAnyOperationsAborted = True
+                        Continue For
+                    End If
                     If File.Exists(strTo) Then
                         If bAsk AndAlso MsgBox("'" & Path.GetFileName(strTo) & "' は既にあります。置き換えますか?",
                                                MsgBoxStyle.YesNo Or MsgBoxStyle.Exclamation, "ファイルの置き換え") <> MsgBoxResult.Yes Then

@@ -125,6 +125,10 @@ Public Class LauncherTest
         Pick("x")
         Assert.Empty(Link("LinkRename"))
         Assert.Equal("x2,y", Names())
+        ' A name left empty is refused, not made ".ble".
+        Answer = ""
+        Pick("x2")
+        Assert.Equal({"操作に失敗しました"}, Link("LinkRename"))
         Pick("y")
         Assert.Empty(Link("LinkDelete"))
         Assert.Equal("x2", Names())
@@ -147,6 +151,15 @@ Public Class LauncherTest
         Assert.Equal("b,a,set,v1.2", Names())
         Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\ExampleSoft\BuildingEditor Professional\Startup")
             Assert.Equal({"1", ""}, {CStr(key.GetValue("ShowFolder")), CStr(key.GetValue("DefFolder"))})
+        End Using
+        ' Started with no folder shown, the current folder chosen as the default is none.
+        Using again As New frmMain()
+            again.Show()
+            DefaultDir = True
+            GetType(frmMain).GetMethod("LinkViewOpt_LinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(again, {again, Nothing})
+        End Using
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\ExampleSoft\BuildingEditor Professional\Startup")
+            Assert.Equal("", CStr(key.GetValue("DefFolder")))
         End Using
     End Sub
 
