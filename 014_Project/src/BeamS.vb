@@ -616,16 +616,16 @@ Module BeamS
         pr_print4(g, Font1, 4, 2, "Ze", 14, line(0), 27, line(1), 40, line(2))
         pr_print2(g, Font1, 4, 53, line(3), 66, line(4))
 
-        For cs = 1 To 4
-            base = 9 * (cs - 1)
-            y = 5 + 5 * (cs - 1)
+        For cs = 0 To 3
+            base = 9 * cs
+            y = 5 + 5 * cs
             For j = 0 To 4
                 line(j) = beam_182(t_to_kn(resf(65 + base + j)))
             Next j
-            pr_print4(g, Font1, y, 1, CASE_NAME(cs - 1), 7, "M", 11, line(0), 24, line(1))
+            pr_print4(g, Font1, y, 1, CASE_NAME(cs), 7, "M", 11, line(0), 24, line(1))
             pr_print3(g, Font1, y, 37, line(2), 50, line(3), 63, line(4))
             For j = 0 To 4
-                line(j) = num_out_f(resf(39 + 3 * (cs - 1) + FB_POS(j)))
+                line(j) = num_out_f(resf(39 + 3 * cs + FB_POS(j)))
                 num_out_22(datf1(3 + FB_POS(j)), mayr)
                 line(j) = line(j) & " " & mayr
             Next j
