@@ -13,8 +13,10 @@ if ! locale -a | grep -qi '^ja_JP.utf8$'; then
   grep -q '^ja_JP.UTF-8' /etc/locale.gen || echo 'ja_JP.UTF-8 UTF-8' >> /etc/locale.gen
   locale-gen
 fi
+# -noreset: without it the server resets each time its last client leaves, and refuses a client
+# that comes in the meantime ("Could not open display").
 if ! pgrep -f "Xvfb :99 " >/dev/null; then
-  (Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &)
+  (Xvfb :99 -noreset -screen 0 1280x1024x24 >/dev/null 2>&1 &)
   sleep 2
 fi
 if ! pgrep -x cupsd >/dev/null; then
