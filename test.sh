@@ -17,7 +17,7 @@ rm -rf TestResults && mkdir -p TestResults
 code=0
 for n in ${@:-$(cd tests && ls -d [0-9]*)}; do
   cp "$runner"/xunit.console.exe* "$runner"/xunit.runner.*.dll tests/$n/bin/Debug/
-  mono tests/$n/bin/Debug/xunit.console.exe tests/$n/bin/Debug/Tests$n.dll -parallel none -noshadow -noappdomain -xml TestResults/$n.xml || code=1
+  mono tests/$n/bin/Debug/xunit.console.exe tests/$n/bin/Debug/Tests$n.dll -parallel none -noappdomain -xml TestResults/$n.xml || code=1
 done
 python3 - TestResults/*.xml <<'PY'
 import sys, xml.etree.ElementTree as ET
