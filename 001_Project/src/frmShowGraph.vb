@@ -102,8 +102,12 @@ Public Class frmShowGraph
         xfn = picGraph.Width - num
         num1 = num
         yst = picGraph.Height - num
-        ' The horizontal scale runs from 0 to nmax. If nmax is 0, or mmax equals mmini, the scale
-        ' is infinite and CInt below throws.
+        ' The horizontal scale runs from 0 to nmax. If nmax is 0, or mmax equals mmini, there is
+        ' no scale and only the cleared box is shown.
+        If nmax - tmpini = 0 Or mmax - mmini = 0 Then
+            g.Clear(Color.White)
+            Exit Sub
+        End If
         sx = (xfn - xst) / (nmax - tmpini)
         sy = (yst - num1) / (mmax - mmini)
         ' For example, nmax 1000 gives sx 0.208 and xu 68, the left margin. A negative mmini moves
@@ -233,6 +237,9 @@ Public Class frmShowGraph
         g.DrawLine(pen, nc - num, mc, nc + num, mc)
         g.DrawLine(pen, nc, mc - num, nc, mc + num)
         g.DrawString("短期応力", font, brush, CSng(nc + 2 * strheight2), CSng(mc - strheight2))
+        pen.Dispose()
+        font.Dispose()
+        brush.Dispose()
 
     End Sub
 
@@ -247,6 +254,7 @@ Public Class frmShowGraph
 
         g.Clear(Color.White)
         mn_draw(g)
+        g.Dispose()
 
         CB = New DataObject
         CB.SetData(bmp)
