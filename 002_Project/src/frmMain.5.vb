@@ -614,6 +614,7 @@ Partial Public Class frmMain
         If (f.ShowDialog = DialogResult.OK) Then
             print_begin()
         End If
+        f.Dispose()
 
     End Sub
 
