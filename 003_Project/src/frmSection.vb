@@ -96,10 +96,13 @@ Public Class frmSection
             Exit Sub
         End If
 
-        ' Only the entered fields are written; later entries of svf1 keep their previous values.
+        ' Only the entered fields are written, except that an omitted corner radius is stored as 0;
+        ' other later entries of svf1 keep their previous values.
         For i = 0 To num2
             svf1(i) = v(i)
         Next
+        If (job_flg = 3) Then svf1(4) = v(4)
+        If (job_flg = 4) Then svf1(3) = v(3)
 
         ' Setting DialogResult closes the dialog; the error paths return without it, so the dialog
         ' stays open for correction.
