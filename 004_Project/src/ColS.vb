@@ -873,6 +873,7 @@ Module ColS
 				17 * line_h, 0, 1)
 		Call pr_line(g, (wy6 + 0.5) * chrx, 2 * line_h, (wy6 + 0.5) * chrx, _
 			 17 * line_h, 0, 1)
+		fnt1.Dispose()
 		'
 	End Sub
 	Private Function col_n_182(ByVal w As Single) As String
