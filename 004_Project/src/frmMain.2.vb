@@ -462,6 +462,7 @@ Partial Public Class frmMain
 		PrintDocument1.DocumentName = job_name
 		pv.PrintPreviewControl1.Document = PrintDocument1
 		DialogRes = pv.ShowDialog()
+		pv.Dispose()
 		If DialogRes = DialogResult.OK Then
 			' print_begin shows its own dialog and resets the page counters again, so a preview
 			' run does not leave printing half done.
