@@ -61,9 +61,6 @@ Module BeamS
             counter = beam_import()
         ElseIf calc_stat = 3 Then
             FilWrk = "c:\temp\beam1.wrk"
-            If System.IO.File.Exists(FilWrk) Then
-                System.IO.File.Delete(FilWrk)
-            End If
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
             ' Integer division into whole records. The 10 bytes added let a file up to 10 bytes
             ' short of a full record still count it: 1590 bytes gives 1600 \ 800 = 2.
@@ -267,7 +264,7 @@ Module BeamS
             wai(10) = wfa(21) + 0.1
             datf1(29) = wfa(22)
             datf1(30) = wfa(23)
-            If datf1(29) > 0.1 Then dati(15) = 1
+            If datf1(29) > 0.1 Then dati(15) = 1 Else dati(15) = 0
             ' Length arrives in cm and is kept in m: 650 becomes 6.5. Joint lengths whose sum
             ' exceeds the length are dropped, so the member is treated as having no joints.
             datf1(0) = wfb(0) / 100
@@ -630,11 +627,11 @@ Module BeamS
                 resf(3) = aa * sgb * sgb + bb * sgb + cc
                 resf(7) = resf(8) - ewb * datf(2)
                 resf(11) = Math.Abs(resf(3)) + resf(7)
-                resf(15) = Math.Abs(resf(16) - sgb * (datf(11) + datf(12)) / datf(0))
+                resf(15) = Math.Abs(resf(16) - datf(2) * (datf(11) + datf(12)) / datf(0))
                 resf(19) = resf(15) + ewb
                 If snow_case = 0 And dati(13) = 2 Then
                     resf(11) = Math.Abs(aaa * sgb * sgb + bbb * sgb + ccc) + resf(7)
-                    resf(19) = Math.Abs(exm - sgb * (exl + exm) / datf(0)) + ewb
+                    resf(19) = Math.Abs(exm - datf(2) * (exl + exm) / datf(0)) + ewb
                 End If
             ElseIf dati(12) = 1 Then
                 resf(3) = resf(0) * datf(2) / datf(0)
@@ -1728,6 +1725,7 @@ Module BeamS
         For i = 0 To 3
             pr_line(g, (24 + 13 * i) * chrx, 3 * line_h, (24 + 13 * i) * chrx, 15 * line_h, 0, 1)
         Next
+        Font1.Dispose()
 
     End Sub
     ''' <summary>
