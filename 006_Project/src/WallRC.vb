@@ -72,7 +72,6 @@ Module WallRC
             counter = swall_import()
         ElseIf calc_stat = 3 Then
             FilWrk = "c:\temp\col0.wrk"
-            If System.IO.File.Exists(FilWrk) Then System.IO.File.Delete(FilWrk)
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
 
             ' Counts whole records. The +10 lets a file up to 10 bytes short of a full record
@@ -426,7 +425,7 @@ Module WallRC
         ' flagged.
         If resf(1) < 0.95 * resf(2) Then : err_index(0) = 1 : End If
         If 100.0 * resf(0) < 0.95 * dat(11) Then : err_index(1) = 1 : End If
-        If resf(14) > 1 Or resf(22) > 1 Then : err_index(2) = 1 : End If
+        If resf(13) > 1 Or resf(14) > 1 Or resf(21) > 1 Or resf(22) > 1 Then : err_index(2) = 1 : End If
         If resf(5) > 1 Then : err_index(3) = 1 : End If
         If resf(15) > 1 Or resf(23) > 1 Then : err_index(4) = 1 : End If
         swall_150 = 1
@@ -616,6 +615,7 @@ Module WallRC
         Call pr_print1(g, fnt, 16, y + 2, title1(0) & title1(1) & title1(2))
 
         Call pr_box(g, 0, line_h, pr_xw * chrx, 17 * line_h, 1)
+        fnt.Dispose()
 
     End Sub
     Private Function pp(ByRef k As Single) As Single
