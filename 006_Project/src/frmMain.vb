@@ -422,6 +422,7 @@ Public Class frmMain
             ' 印刷開始
             print_begin()
         End If
+        dlg.Dispose()
 
 
     End Sub
