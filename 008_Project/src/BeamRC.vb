@@ -1202,12 +1202,11 @@ Module BeamRC
                     Next
                 Next
 
+                r = 0
+                pt = 100000 * Math.Abs(datf(3 + 10 * i)) / (ft(0) * (s - a) * 7 / 8)
+                pt = pt / (d * (s - a))
+
                 If i <> 1 Then
-
-                    r = 0
-                    pt = 100000 * Math.Abs(datf(3 + 10 * i)) / (ft(0) * (s - a) * 7 / 8)
-                    pt = pt / (d * (s - a))
-
                     If pt < 0.02 Then
                         ix = 1
                     Else
@@ -1748,6 +1747,7 @@ Module BeamRC
         pr_line(g, 20 * (chrx), (line_h), 20 * (chrx), (17 * line_h), 0, 1)
         pr_line(g, 40 * (chrx), 2 * (line_h), 40 * (chrx), (17 * line_h), 0, 1)
         pr_line(g, 60 * (chrx), 2 * (line_h), 60 * (chrx), (17 * line_h), 0, 1)
+        f.Dispose()
 
     End Sub
 
