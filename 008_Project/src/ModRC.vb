@@ -1059,7 +1059,7 @@ Module ModRC
         Dim i As Integer
         Dim j As Integer
 
-        Dim rkey As RegistryKey
+        Dim rkey As RegistryKey = Nothing
 
         ' リターン値の設定 0:成功
         set_env = 0
@@ -1123,6 +1123,9 @@ Module ModRC
             rkey.Close()
         Catch
             ' レジストリへのアクセスの失敗
+            If Not rkey Is Nothing Then
+                rkey.Close()
+            End If
             set_env = -1
             ' Returning here skips the command line and the strength table, so bar_si keeps its
             ' earlier contents.
@@ -1247,6 +1250,7 @@ Module ModRC
         ' chry is the font line height in the units of g. chrx, half of it, is the horizontal step
         ' for pr_print1 and pr_page.
         chry = fnt2.GetHeight(g)
+        fnt2.Dispose()
 
         chrx = chry / 2
         line_h = 1.0 * chry
@@ -1328,6 +1332,7 @@ Module ModRC
         ' When printed, the number is pr_page_num + page_num − 1, so pr_page_num = 1 and page 3
         ' give "(3)". len_no counts one character more than that text.
         If pr_page_print = 0 Then
+            fnt.Dispose()
             Exit Sub
         End If
 
@@ -1355,6 +1360,7 @@ Module ModRC
         End If
 
         g.DrawString(page_no, fnt, System.Drawing.Brushes.Black, no_x, no_y)
+        fnt.Dispose()
 
     End Sub
 
@@ -1409,6 +1415,7 @@ Module ModRC
         ' Width and height use absolute differences, but the corner is always x1, y1, so x1, y1
         ' must be the top-left corner.
         g.DrawRectangle(pn, cur_x + pr_scale_x * x1, cur_y + pr_scale_y * y1, dx, dy)
+        pn.Dispose()
 
     End Sub
 
@@ -1425,6 +1432,7 @@ Module ModRC
         End If
         pn.Width = nWidth * pr_line_width
         g.DrawLine(pn, cur_x + pr_scale_x * x1, cur_y + pr_scale_y * y1, cur_x + pr_scale_x * x2, cur_y + pr_scale_y * y2)
+        pn.Dispose()
 
     End Sub
 
