@@ -1092,6 +1092,7 @@ Module WallRC
 		End If
 		pr_print1(g, gothic, 15, w_fixpos, textline(0) & textline(1))
 		pr_box(g, 0, line_h, pr_xw * chrx, (pr_yw - 1) * line_h, 1)
+		gothic.Dispose()
 		
 	End Sub
 	
