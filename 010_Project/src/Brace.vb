@@ -404,6 +404,7 @@ Module Brace
         End If
 
         Call pr_box(g, 0, line_h, pr_xw * chrx, 9 * line_h, 1)
+        fnt.Dispose()
 
     End Sub
     Private Function pp(ByRef k As Single) As Single
