@@ -72,7 +72,6 @@ Module WallSRC
             counter = swall_import()
         ElseIf calc_stat = 3 Then '開発中のプロジェクトからすぐに呼び出して印刷するとき
             FilWrk = "c:\temp\swall.wrk"
-            If System.IO.File.Exists(FilWrk) Then System.IO.File.Delete(FilWrk)
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
             counter = (FileLen(FilWrk) + 10) \ datsize
         End If
@@ -1046,6 +1045,7 @@ Module WallSRC
 
         pr_print1(g, font_1, 18.0, w, "  " & str(0) & str(1))
         pr_box(g, 0, line_h, pr_xw * chrx, (pr_yw - 1) * line_h, 1)
+        font_1.Dispose()
     End Sub
 
     '材料の印字
