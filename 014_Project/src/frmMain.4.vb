@@ -389,6 +389,7 @@ Partial Public Class frmMain
 
         frmPreview1.PrintPreviewControl1.Document = PrintDocument1
         k = frmPreview1.ShowDialog()
+        frmPreview1.Dispose()
         If k = DialogResult.OK Then print_begin()
     End Sub
 
