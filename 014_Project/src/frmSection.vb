@@ -54,7 +54,7 @@ Public Class frmSection
 				Exit Sub
 			End If
 			For j = 0 To 4
-				jbuf(i) = 0
+				jbuf(j) = 0
 			Next 
 			
 			k = 0
@@ -71,14 +71,13 @@ Public Class frmSection
 				err_200("断面寸法の入力に誤りがあります", 0)
 				Exit Sub
 			End If
-			' Only indices 0 to k are copied, so four values leave the stored radius at index 4 as
-			' it was.
+			' All indices 0 to 4 are copied, so four values store a radius of 0 at index 4.
 			If i = 0 Then
-				For j = 0 To k
+				For j = 0 To 4
 					svf1(j) = jbuf(j)
 				Next 
 			Else
-				For j = 0 To k
+				For j = 0 To 4
 					svf2(j) = jbuf(j)
 				Next 
 			End If
