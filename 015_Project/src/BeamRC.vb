@@ -1725,7 +1725,7 @@ Module BeamRC
 									bar_pt = 0.002
 								End If
 								'               引張鉄筋の許容応力度
-								sgm_a(s) = 2 * (bar_mm - 0.067 * resf(r * Rn + 14 + s) * pt(r, 0) * bar_diameter * fc(s))
+								sgm_a(s) = 2 * (bar_mm - 0.667 * resf(r * Rn + 14 + s) * pt(r, 0) * bar_diameter * fc(s))
 								sgm_a(s) = sgm_a(s) / (pt(r, 0) * bar_diameter * ft1(s)) + bar_pt
 							End If
 						End If
@@ -2662,6 +2662,7 @@ Module BeamRC
 		pr_line(g, 64 * chrx, line_h, 64 * chrx, (pr_yw - 1) * line_h, 0, 1)
 		pr_line(g, 34 * chrx, 2 * line_h, 34 * chrx, (pr_yw - 1) * line_h, 0, 1)
 		pr_line(g, 49 * chrx, 2 * line_h, 49 * chrx, (pr_yw - 1) * line_h, 0, 1)
+		big.Dispose()
 
 
 	End Sub
