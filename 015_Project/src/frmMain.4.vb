@@ -543,6 +543,7 @@ Partial Public Class frmMain
 		If frmDlg.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 			Call print_begin()
 		End If
+		frmDlg.Dispose()
 		
 	End Sub
 	
