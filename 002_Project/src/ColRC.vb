@@ -108,9 +108,6 @@ Module ColRC
             counter = col_import()      '/* 数式計算を行う */
         ElseIf calc_stat = 3 Then       '/* プリントのみのとき */
             FilWrk = "c:\temp\col0.wrk"   '/* 計算結果ファイルの指定 */
-            If File.Exists(FilWrk) = True Then
-                File.Delete(FilWrk)
-            End If
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
             ' Counts whole records with 10 bytes of slack; 1906 bytes gives 1916 \ 958 = 2.
             ct = CInt((FileLen(FilWrk) + 10) \ datsize)

@@ -103,10 +103,6 @@ Module ColS
         ElseIf calc_stat = 3 Then
             FilWrk = "c:\temp\col1.wrk"
             
-            If System.IO.File.Exists(FilWrk) Then
-                System.IO.File.Delete(FilWrk)
-            End If
-            
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
             
             counter = ((FileLen(FilWrk) + 10) \ datsize)

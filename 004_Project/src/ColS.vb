@@ -74,10 +74,8 @@ Module ColS
 			counter = col_import()
 		ElseIf calc_stat = 3 Then
 			FilWrk = "c:\temp\col1.wrk"
-			If System.IO.File.Exists(FilWrk) Then System.IO.File.Delete(FilWrk)
 			FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
-			' FileLen is 0 on the new file, so counter starts at 0. The +10 lets a file up to 10
-			' bytes short still count its last record.
+			' The +10 lets a file up to 10 bytes short still count its last record.
 			counter = (FileLen(FilWrk) + 10) \ datsize
 		End If
 		'

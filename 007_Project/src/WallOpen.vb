@@ -65,9 +65,6 @@ Module WallOpen
         ElseIf calc_stat = 3 Then
             'デバック用
             FilWrk = "c:\temp\swall.wrk"
-            If File.Exists(FilWrk) Then
-                File.Delete(FilWrk)
-            End If
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
             counter = (FileLen(FilWrk) + 10) \ datsize
         End If

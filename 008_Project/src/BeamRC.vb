@@ -73,13 +73,9 @@ Module BeamRC
             counter = beam_import()
         ElseIf calc_stat = 3 Then
             FilWrk = "c:\temp\beam0.wrk"
-            If File.Exists(FilWrk) Then
-                File.Delete(FilWrk)
-            End If
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
             ' Integer division by the record size: a length up to 10 bytes short of a whole record
-            ' still counts that record. The file has just been recreated, so the length here is 0
-            ' and counter is 0.
+            ' still counts that record.
             counter = (FileLen(FilWrk) + 10) \ datsize
         End If
         If calc_stat > 0 Then   '*暫定

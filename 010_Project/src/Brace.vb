@@ -67,9 +67,8 @@ Module Brace
             counter = brace_import()
         ElseIf calc_stat = 3 Then
             FilWrk = "c:\temp\brace.wrk"
-            If System.IO.File.Exists(FilWrk) Then System.IO.File.Delete(FilWrk)
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
-            ' Just after the delete the file is empty, so this gives (0+10)\142 = 0.
+            ' The +10 lets a file up to 10 bytes short still count its last record.
             counter = (FileLen(FilWrk) + 10) \ datsize
 
         End If

@@ -97,9 +97,6 @@ Module BeamSRC
             counter = beam_import()
         ElseIf Project.calc_stat = 3 Then   '表印刷
             FilWrk = "c:\temp\beam2.wrk"
-            If System.IO.File.Exists(FilWrk) Then
-                System.IO.File.Delete(FilWrk)
-            End If
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
             ' Counts records from the file length; the +10 also counts a last record up to 10
             ' bytes short.

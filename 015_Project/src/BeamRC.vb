@@ -87,13 +87,9 @@ Module BeamRC
 			'    スタンドアロンのインポート無し
 
 			FilWrk = "c:\temp\beam0.wrk"
-			If System.IO.File.Exists(FilWrk) Then
-				System.IO.File.Delete(FilWrk)
-			End If
 			FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
 			' Integer division counts whole records. Adding 10 lets a length a few bytes short of
-			' a full record still count, so 1270 bytes gives 1280 \ 640 = 2. The file was just
-			' recreated here, so this comes to 0.
+			' a full record still count, so 1270 bytes gives 1280 \ 640 = 2.
 			counter = (FileLen(FilWrk) + 10) \ datsize
 		End If
 

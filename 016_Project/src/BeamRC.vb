@@ -90,12 +90,8 @@ Module BeamRC
             counter = panel_import()
         ElseIf calc_stat = 3 Then
             FilWrk = "c:\temp\panel0.wrk"
-            If System.IO.File.Exists(FilWrk) Then
-                System.IO.File.Delete(FilWrk)
-            End If
             FileOpen(1, FilWrk, OpenMode.Binary, OpenAccess.ReadWrite)
-            ' The +10 lets a file a few bytes short of whole records still count each one. The
-            ' file was just recreated empty, so this gives 0.
+            ' The +10 lets a file a few bytes short of whole records still count each one.
             counter = (FileLen(FilWrk) + 10) \ datsize
         End If
         '
