@@ -139,9 +139,12 @@ Public Class frmSection
             Exit Sub
         End If
 
+        ' An omitted r is stored as 0, so removing it clears the one stored before.
         For ic = 0 To ic_max
             svf1(ic) = vf(ic)
         Next
+        If job_flg = 3 Then svf1(4) = vf(4)
+        If job_flg = 4 Then svf1(3) = vf(3)
 
         ' Setting DialogResult closes the modal dialog, while the error paths return first and
         ' keep it open for correction.
