@@ -458,6 +458,7 @@ Partial Public Class frmMain
 		If frmPrev.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 			print_begin()
 		End If
+		frmPrev.Dispose()
 	End Sub
 	
 	Private Sub cboMode_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboMode.SelectedIndexChanged

@@ -690,6 +690,7 @@ Partial Public Class frmMain
         If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             print_begin()
         End If
+        frm.Dispose()
     End Sub
 #End Region
 End Class

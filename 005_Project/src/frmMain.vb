@@ -540,6 +540,7 @@ Public Class frmMain
         If f.ShowDialog() = DialogResult.OK Then
             Call print_begin()
         End If
+        f.Dispose()
 
     End Sub
 

@@ -541,6 +541,7 @@ Public Class frmMain
         Else
             Call print_begin()
         End If
+        preview.Dispose()
 
     End Sub
 #End Region

@@ -464,6 +464,7 @@ L_1:
         ' OK in the preview goes through the print dialog, which stores the edits again before
         ' printing.
         If f.ShowDialog() = System.Windows.Forms.DialogResult.OK Then print_begin()
+        f.Dispose()
 
     End Sub
 

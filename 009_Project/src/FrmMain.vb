@@ -464,6 +464,7 @@ Public Class frmMain
         If (PrevW.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
             Call print_begin()
         End If
+        PrevW.Dispose()
     End Sub
 
     '_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/

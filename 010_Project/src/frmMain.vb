@@ -234,6 +234,7 @@ Public Class frmMain
             ' Accepting the preview opens the print dialog instead of printing directly.
             Call print_begin()
         End If
+        frm.Dispose()
 
     End Sub
 

@@ -697,6 +697,7 @@ Partial Public Class frmMain
         If preview_frm.ShowDialog() = DialogResult.OK Then
             print_begin()
         End If
+        preview_frm.Dispose()
 
     End Sub
 

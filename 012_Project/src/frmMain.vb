@@ -479,6 +479,7 @@ Public Class frmMain
     If pview.ShowDialog() = DialogResult.OK Then
       Call print_begin()
     End If
+    pview.Dispose()
     '
   End Sub
 

@@ -553,6 +553,7 @@ Public Class frmMain
             '印刷実行
             print_begin()
         End If
+        dlgPre.Dispose()
     End Sub
 
 
