@@ -1258,6 +1258,7 @@ Module ColS
         Next
 
         Call pr_box(g, 0, line_h, pr_xw * chrx, (pr_yw - 1) * line_h, 1)
+        f.Dispose()
 
     End Sub
 

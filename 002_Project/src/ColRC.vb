@@ -2878,6 +2878,7 @@ Module ColRC
         pr_line(g, 31 * chrx, 2 * line_h, 31 * chrx, (pr_yw - 1) * line_h, 0, 1)
         pr_line(g, 23 * chrx, 3 * line_h, 23 * chrx, (pr_yw - 1) * line_h, 0, 1)
         pr_line(g, 39 * chrx, 3 * line_h, 39 * chrx, (pr_yw - 1) * line_h, 0, 1)
+        font.Dispose()
 
     End Sub
 

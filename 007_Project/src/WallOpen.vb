@@ -991,6 +991,7 @@ Module WallOpen
         pr_print1(g, ft, 16, X, str(0) & str(1))
         '枠の印字
         pr_box(g, 0, line_h, pr_xw * chrx, (pr_yw - 1) * line_h, 1)
+        ft.Dispose()
     End Sub
 
 End Module

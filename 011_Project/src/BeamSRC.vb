@@ -2622,6 +2622,7 @@ Module BeamSRC
         For i = 0 To 3
             Call pr_line(g, (30 + 13 * i) * chrx, 6 * line_h, (30 + 13 * i) * chrx, 24 * line_h, 0, 1)
         Next
+        ft.Dispose()
     End Sub
 
     ''' <summary>

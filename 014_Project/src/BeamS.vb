@@ -657,6 +657,7 @@ Module BeamS
         For i = 0 To 3
             pr_line(g, (24 + 13 * i) * chrx, 3 * line_h, (24 + 13 * i) * chrx, 25 * line_h, 0, 1)
         Next
+        Font1.Dispose()
 
     End Sub
     ''' <summary>

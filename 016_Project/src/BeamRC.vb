@@ -1322,6 +1322,7 @@ Module BeamRC
         '
         Call pr_box(g, 0, line_h, pr_xw * chrx, (pr_yw - 1) * line_h, 1)
         '
+        pr_font.Dispose()
     End Sub
 
     Public Function get_bar_str(ByVal n1 As Integer, ByVal n2 As Integer, ByVal nbar As Integer, Optional ByVal nSlab As Integer = 0) As String
