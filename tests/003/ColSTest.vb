@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports Project
 Imports Xunit
 
@@ -69,6 +70,18 @@ Public Class ColSTest
         datf1(2) = lb
         Assert.Equal(1, ColS.col_150(datf1, datf2, dati, opt, resf1, resf2, resi))
         Near(fb, resf1(37))
+    End Sub
+
+    ' 断面の変更: an H section entered without its fifth value, the corner radius, has none.
+    <Fact>
+    Public Sub SectionDialogStoresAnOmittedRadiusAsZero()
+        job_flg = 3
+        svf1(4) = 13
+        Using f As New frmSection()
+            f.txtSection.Text = "300*150*6.5*9"
+            GetType(frmSection).GetMethod("btnOk_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty})
+        End Using
+        Assert.Equal({300.0F, 150.0F, 6.5F, 9.0F, 0.0F}, svf1.Take(5).ToArray())
     End Sub
 
 End Class

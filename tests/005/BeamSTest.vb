@@ -73,6 +73,34 @@ Public Class BeamSTest
         Assert.Equal(inside, resf(66))
     End Sub
 
+    ' End shears 60 and 40 kN over 8 m with joints 2 m in: the left joint takes 60 - 2 × 100 / 8 =
+    ' 35, the right one, measured from its own end, 40 - 25 = 15.
+    <Fact>
+    Public Sub EachJointShearIsMeasuredFromItsOwnEnd()
+        Load(2)
+        datf1(1) = 2 : datf1(2) = 2 : datf1(11) = 60 : datf1(12) = 40
+        BeamS.beam_150(datf1, datf2, dati, opt, resf, resi)
+        Near(resf(14) * 15 / 35, resf(15))
+    End Sub
+
+    ' G2 (capacity value 300) before G1 (none): G1 is checked without G2's capacity flag.
+    <Fact>
+    Public Sub CapacityFlagIsReadForEachMember()
+        Dim lines() As String = IO.File.ReadAllLines(SamplePath("005"))
+        Dim export As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllLines(export, lines.Take(2).Concat(lines.Skip(9)).Concat(lines.Skip(2).Take(7)))
+        work = Host.Prepare("005", export, New String() {})
+        IO.File.Delete(export)
+        Try
+            Assert.Equal(0, Host.RunProgram("005", "/S=0", 120000))
+            Load(2)
+            Assert.Equal("G1", title)
+            Assert.Equal(0, dati(15))
+        Finally
+            work = Nothing
+        End Try
+    End Sub
+
     ' Snow: ratios are divided by 1.5 and fb raised by 1.5.
     <Fact>
     Public Sub SnowCaseUsesShortTermAllowables()

@@ -64,6 +64,10 @@ Public Class WallRCTest
         WallRC.swall_150(datf, dati, resf, kei_mat)
         Assert.Equal(2 * 71.5! / (180 * 250), resf(0), 6)
         Assert.Equal(0, WallRC.err_index(1))
+        ' with 6-D25, the upper-end moment alone beyond Ma is a bending failure too
+        dati(4) = 6 : dati(5) = 5 : datf(7) = 100000 : datf(8) = 0
+        WallRC.swall_150(datf, dati, resf, kei_mat)
+        Assert.Equal(1, WallRC.err_index(2))
     End Sub
 
     <Fact>

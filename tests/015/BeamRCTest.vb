@@ -44,6 +44,21 @@ Public Class BeamRCTest
         End Try
     End Sub
 
+    ' Snow: the concrete carries two thirds of its share, so a 50 kN shear at G1's left end,
+    ' with no pitch given, leaves the pitch at 175 mm, as with no shear at all.
+    <Fact>
+    Public Sub SnowStirrupPitchCountsTwoThirdsOfTheConcrete()
+        Open("Snow=1")
+        Try
+            Ref(1)
+            datf(5) = 50 : dati(5) = 0
+            BeamRC.beam_150(datf, dati, resf, opt, ud, kei_mat)
+            Assert.Equal(175, dati(5))
+        Finally
+            WorkFile.CloseAs(GetType(BeamRC))
+        End Try
+    End Sub
+
     ' Two top bars left at G2's left end raise the bond stress past the allowable: the check
     ' counts it and the viewer marks it red, though beam_150 stores the stresses scaled by 0.1.
     <Fact>
