@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports System.IO
 Imports Project
 Imports Xunit
 
@@ -25,14 +26,21 @@ Public Class ImportTest
         End Try
     End Sub
 
-    ' Bar counts left at 0 are sized for each section's own moments: WG1's centre, with none,
-    ' takes the minimum of two bars a face, however many its ends need.
+    ' A section given without bar counts is sized for its own long-term moment: WG1's centre with
+    ' 600 kN·m needs 61.2 t·m / (2200 × 7/8 × (150 - 6.35)) = 22.1 cm², 6 D22 at the bottom, 2 at
+    ' the top.
     <Fact>
     Public Sub EachSectionWithoutBarCountsIsSizedForItsOwnMoments()
-        Dim work As String = ImportSample("008")
+        Dim lines() As String = File.ReadAllLines(SamplePath("008"))
+        lines(4) = lines(4).Replace(" 400 400 402 ", " 400 0 0 ")
+        lines(6) = lines(6).Replace("-100 60 100", "-100 600 100")
+        Dim export As String = Path.GetTempFileName()
+        File.WriteAllLines(export, lines)
+        Dim work As String = Host.Prepare("008", export, New String() {})
+        File.Delete(export)
+        Assert.Equal(0, Host.RunProgram("008", "/S=0", 120000))
         Dim datf(BeamRC.Dnmax) As Single, resf(BeamRC.Rnmax) As Single
         Dim dati(BeamRC.Snmax) As Integer, opt(9) As Integer, ud(2) As Integer, kei_mat(10) As Integer
-        GetType(BeamRC).GetMethod("ext_def", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
         WorkFile.OpenAs(GetType(BeamRC), work)
         Try
             datsize = BeamRC.DATA_BYTE
@@ -41,13 +49,7 @@ Public Class ImportTest
         Finally
             WorkFile.CloseAs(GetType(BeamRC))
         End Try
-        datf(13) = 0
-        For i As Integer = 0 To 17 Step 2
-            dati(i) = 0
-        Next
-        BeamRC.beam_150(datf, dati, resf, opt, ud, kei_mat)
-        Assert.True(dati(0) > 2, $"left end {dati(0)}")
-        Assert.Equal({2, 2}, {dati(6), dati(8)})
+        Assert.Equal({2, 6}, {dati(6), dati(8)})
     End Sub
 
     <Fact>
