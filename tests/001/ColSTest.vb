@@ -37,11 +37,8 @@ Public Class ColSTest
     <Fact>
     Public Sub CurvesFollowTheStrongAxisOfTheMember()
         Dim s() As String = File.ReadAllLines(SamplePath("001"))
-        Dim export As String = Path.GetTempFileName()
-        File.WriteAllLines(export, {s(0), "C1-Y", s(2), "1" & s(3).Substring(1), s(4), s(5), s(6),
-                                    "C1-P", s(8), "3,318.5,9,0,0,0,0,1,4,24,235,1,1,1,1", s(4), s(5), s(6)})
-        Dim work As String = Host.Prepare("001", export, {})
-        Assert.Equal(0, Host.RunProgram("001", "/S=0", 120000))
+        Dim work As String = ImportLines("001", {s(0), "C1-Y", s(2), "1" & s(3).Substring(1), s(4), s(5), s(6),
+                                                 "C1-P", s(8), "3,318.5,9,0,0,0,0,1,4,24,235,1,1,1,1", s(4), s(5), s(6)})
         Load(work, 1)
         Assert.Equal(55.71, resf1(1), 2)
         Assert.Equal(75.43, resf1(11), 2)

@@ -11,12 +11,7 @@ Public Class ColRCTest
     ''' <summary>Imports the sample, or the sample with its lines changed, through the program.</summary>
     Private Function Import(ByVal edit As Func(Of String(), String()), ByVal ParamArray settings() As String) As String
         If edit Is Nothing Then Return ImportSample("002", settings)
-        Dim export As String = IO.Path.GetTempFileName()
-        IO.File.WriteAllText(export, String.Join(vbCrLf, edit(IO.File.ReadAllLines(SamplePath("002")))) & vbCrLf)
-        Dim work As String = Host.Prepare("002", export, settings)
-        IO.File.Delete(export)
-        Assert.Equal(0, Host.RunProgram("002", "/S=0", 120000))
-        Return work
+        Return ImportLines("002", edit(IO.File.ReadAllLines(SamplePath("002"))), settings)
     End Function
 
     ''' <summary>Reads member n of the work file back as the viewer does.</summary>

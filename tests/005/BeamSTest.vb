@@ -87,12 +87,8 @@ Public Class BeamSTest
     <Fact>
     Public Sub CapacityFlagIsReadForEachMember()
         Dim lines() As String = IO.File.ReadAllLines(SamplePath("005"))
-        Dim export As String = IO.Path.GetTempFileName()
-        IO.File.WriteAllLines(export, lines.Take(2).Concat(lines.Skip(9)).Concat(lines.Skip(2).Take(7)))
-        work = Host.Prepare("005", export, New String() {})
-        IO.File.Delete(export)
         Try
-            Assert.Equal(0, Host.RunProgram("005", "/S=0", 120000))
+            work = ImportLines("005", lines.Take(2).Concat(lines.Skip(9)).Concat(lines.Skip(2).Take(7)))
             Load(2)
             Assert.Equal("G1", title)
             Assert.Equal(0, dati(15))

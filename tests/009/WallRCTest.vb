@@ -61,11 +61,7 @@ Public Class WallRCTest
     Public Sub RoundBarsAndHighStrengthHoopsFollowTheHostSettings()
         Dim lines() As String = IO.File.ReadAllLines(SamplePath("009"))
         lines(6) = "60,60,4,11,100,0,60,60,4,1,100,0"
-        Dim export As String = IO.Path.GetTempFileName()
-        IO.File.WriteAllText(export, String.Join(vbCrLf, lines) & vbCrLf)
-        Dim work As String = Host.Prepare("009", export, {"BarR4=1", "BarR5=1", "BarUse=1", "BarName1=S785", "BarMat11=1.5", "BarMat13=590", "BarMat14=0.002"})
-        IO.File.Delete(export)
-        Assert.Equal(0, Host.RunProgram("009", "/S=0", 120000))
+        Dim work As String = ImportLines("009", lines, "BarR4=1", "BarR5=1", "BarUse=1", "BarName1=S785", "BarMat11=1.5", "BarMat13=590", "BarMat14=0.002")
         Read(work, 1)
         ' 2-R9@200: 0.64 cm2 a bar
         Assert.Equal(2 * 0.64! / (18 * 20), resf(6), 5)
