@@ -749,7 +749,7 @@ Module WallOpen
         If nop > 1 Then '２つの開口
             '開口が横に並んでいる場合
             If a1 > a2 AndAlso c1 <= c2 + d2 AndAlso c1 + d1 >= c2 Then
-                x0 = (a1 - a2) \ 2
+                x0 = (a1 - a2 - b2) \ 2
                 If x0 > 500 Then x0 = 500
                 el(0) = x0
                 el(1) = 0
@@ -763,7 +763,7 @@ Module WallOpen
             End If
             '開口が縦に並んでいる場合
             If c1 > c2 AndAlso a1 <= a2 + b2 AndAlso a1 + b1 >= a2 Then
-                x0 = (c1 - c2) \ 2
+                x0 = (c1 - c2 - d2) \ 2
                 If x0 > 500 Then x0 = 500
                 ed(0) = x0
                 ed(1) = 0
