@@ -772,7 +772,7 @@ Module BeamSRC
             End If
 
             For j = 0 To 4
-                For k = 0 To OptMax
+                For k = 0 To Rn
                     resf(j, k) = 0
                 Next
             Next
@@ -1912,7 +1912,7 @@ Module BeamSRC
             ' tc starts as M/(Q*d) from the largest long-term moment and shear. The resulting
             ' factor is clamped to 1..2, and kca stays 1 when the shear is 0.1 or less.
             tc = vs / (vl * vt)
-            tc = 1.0 / (tc + 1.0)
+            tc = 4.0 / (tc + 1.0)
             If tc < 1.0 Then
                 tc = 1
             ElseIf tc > 2.0 Then
@@ -1931,7 +1931,7 @@ Module BeamSRC
             vl = vl + datf1(6)
             If vl > 0.1 Then
                 tc = vs / (vl * vt)
-                tc = 1.0 / (tc + 1.0)
+                tc = 4.0 / (tc + 1.0)
                 If tc < 1.0 Then
                     tc = 1
                 ElseIf tc > 2.0 Then
@@ -2526,7 +2526,7 @@ Module BeamSRC
 
             pp = pp + 1
             For i = 0 To 4
-                If ud(i) <> -1 And resf(i, 1) > EP Then
+                If ud(i) <> -1 And resf(i, 2) > EP Then
                     bs(i) = beam_182(resf(i, 2)) & beam_183(resf(i, 15))    'MS下
                     Call pr_print1(g, ft, pp, txt_h + bar_h0 * i, bs(i))
                 End If

@@ -1,3 +1,5 @@
+Imports System.Drawing
+Imports System.IO
 Imports System.Reflection
 Imports Project
 Imports Xunit
@@ -56,6 +58,67 @@ Public Class BeamSRCTest
         Assert.Equal(1, BeamSRC.beam_150(datf1, datf2, dati1, dati2, resf, opt, ud, kei_mat))
         Assert.Equal(-1, ud(1))
         Assert.InRange(RMo(resf, 2), 386.5!, 387.5!)
+    End Sub
+
+    ' The RC part's long-term allowable shear takes α = 4/(M/(Q·d)+1) within 1..2: G1 is above 1, so
+    ' ten times its long-term moments lowers the allowable.
+    <Fact>
+    Public Sub ShearAllowableFallsAsMOverQdGrows()
+        Try
+            Open(1)
+        Finally
+            WorkFile.CloseAs(GetType(BeamSRC))
+        End Try
+        BeamSRC.beam_150(datf1, datf2, dati1, dati2, resf, opt, ud, kei_mat)
+        Dim before As Single = resf(0, 4) / resf(0, 17)
+        For Each k As Integer In {3, 13, BeamSRC.OptMax}
+            datf1(k) *= 10
+        Next
+        BeamSRC.beam_150(datf1, datf2, dati1, dati2, resf, opt, ud, kei_mat)
+        Assert.True(before > 1.1 * resf(0, 4) / resf(0, 17), before & " " & resf(0, 4) / resf(0, 17))
+    End Sub
+
+    ' Each check starts from cleared results: a member without long-term load after G1 has no
+    ' span over deflection.
+    <Fact>
+    Public Sub EachCheckStartsFromClearedResults()
+        Try
+            Open(1)
+        Finally
+            WorkFile.CloseAs(GetType(BeamSRC))
+        End Try
+        BeamSRC.beam_150(datf1, datf2, dati1, dati2, resf, opt, ud, kei_mat)
+        Assert.True(resf(0, 26) > 0)
+        For Each k As Integer In {3, 5, BeamSRC.OptMax, 25}
+            datf1(k) = 0
+        Next
+        BeamSRC.beam_150(datf1, datf2, dati1, dati2, resf, opt, ud, kei_mat)
+        Assert.Equal(0.0!, resf(0, 26))
+    End Sub
+
+    ' G1's centre and left joint have a bottom-face short-term moment (60 and 190 kN·m) and none on
+    ' the top face: the sheet prints them, so taking them off changes the page.
+    <Fact>
+    Public Sub SheetPrintsABottomFaceShortTermMomentWithoutATopFaceOne()
+        Try
+            Open(1)
+        Finally
+            WorkFile.CloseAs(GetType(BeamSRC))
+        End Try
+        BeamSRC.beam_150(datf1, datf2, dati1, dati2, resf, opt, ud, kei_mat)
+        Dim sheet = Function() As Byte()
+                        Using bmp As New Bitmap(850, 1100), g As Graphics = Graphics.FromImage(bmp), png As New MemoryStream()
+                            g.Clear(Color.White)
+                            pr_init(g, 850, 1100)
+                            GetType(BeamSRC).GetMethod("beam_181", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, {g, datf1, datf2, dati1, dati2, resf, opt, ud, title, l_name, r_name, kei_mat})
+                            bmp.Save(png, Imaging.ImageFormat.Png)
+                            Return png.ToArray()
+                        End Using
+                    End Function
+        Dim printed As Byte() = sheet()
+        Assert.Equal(0.0!, resf(2, 1))
+        resf(1, 2) = 0 : resf(2, 2) = 0
+        Assert.NotEqual(printed, sheet())
     End Sub
 
     ' The viewer shows each joint's full plastic ratio in its own column (66 left, 67 right).
