@@ -26,6 +26,15 @@ Public Class BeamSRCTest
         BeamSRC.beam_ref(datf1, datf2, dati1, dati2, resf, opt, ud, title, l_name, r_name, kei_mat, n, 0)
     End Sub
 
+    ' Reads member n as the viewer shows it and closes the work file.
+    Private Sub Read(ByVal n As Integer)
+        Try
+            Open(n)
+        Finally
+            WorkFile.CloseAs(GetType(BeamSRC))
+        End Try
+    End Sub
+
     Private Shared Function RMo(ByVal resf(,) As Single, ByVal j As Integer) As Single
         Return Math.Max(resf(j, 11), resf(j, 12))
     End Function
@@ -49,11 +58,7 @@ Public Class BeamSRCTest
     ' Without a left joint the centre keeps its effective depth: rMo stays 387 (it became 456).
     <Fact>
     Public Sub CentreDepthDoesNotDependOnTheLeftJoint()
-        Try
-            Open(1)
-        Finally
-            WorkFile.CloseAs(GetType(BeamSRC))
-        End Try
+        Read(1)
         datf1(9) = 0
         Assert.Equal(1, BeamSRC.beam_150(datf1, datf2, dati1, dati2, resf, opt, ud, kei_mat))
         Assert.Equal(-1, ud(1))
@@ -64,29 +69,21 @@ Public Class BeamSRCTest
     ' ten times its long-term moments lowers the allowable.
     <Fact>
     Public Sub ShearAllowableFallsAsMOverQdGrows()
-        Try
-            Open(1)
-        Finally
-            WorkFile.CloseAs(GetType(BeamSRC))
-        End Try
+        Read(1)
         BeamSRC.beam_150(datf1, datf2, dati1, dati2, resf, opt, ud, kei_mat)
         Dim before As Single = resf(0, 4) / resf(0, 17)
         For Each k As Integer In {3, 13, BeamSRC.OptMax}
             datf1(k) *= 10
         Next
         BeamSRC.beam_150(datf1, datf2, dati1, dati2, resf, opt, ud, kei_mat)
-        Assert.True(before > 1.1 * resf(0, 4) / resf(0, 17), before & " " & resf(0, 4) / resf(0, 17))
+        Assert.True(before > 1.1 * resf(0, 4) / resf(0, 17))
     End Sub
 
     ' Each check starts from cleared results: a member without long-term load after G1 has no
     ' span over deflection.
     <Fact>
     Public Sub EachCheckStartsFromClearedResults()
-        Try
-            Open(1)
-        Finally
-            WorkFile.CloseAs(GetType(BeamSRC))
-        End Try
+        Read(1)
         BeamSRC.beam_150(datf1, datf2, dati1, dati2, resf, opt, ud, kei_mat)
         Assert.True(resf(0, 26) > 0)
         For Each k As Integer In {3, 5, BeamSRC.OptMax, 25}
@@ -100,11 +97,7 @@ Public Class BeamSRCTest
     ' the top face: the sheet prints them, so taking them off changes the page.
     <Fact>
     Public Sub SheetPrintsABottomFaceShortTermMomentWithoutATopFaceOne()
-        Try
-            Open(1)
-        Finally
-            WorkFile.CloseAs(GetType(BeamSRC))
-        End Try
+        Read(1)
         BeamSRC.beam_150(datf1, datf2, dati1, dati2, resf, opt, ud, kei_mat)
         Dim sheet = Function() As Byte()
                         Using bmp As New Bitmap(850, 1100), g As Graphics = Graphics.FromImage(bmp), png As New MemoryStream()
