@@ -70,7 +70,6 @@ Public Class BeamSRCTest
     <Fact>
     Public Sub ShearAllowableFallsAsMOverQdGrows()
         Read(1)
-        BeamSRC.beam_150(datf1, datf2, dati1, dati2, resf, opt, ud, kei_mat)
         Dim before As Single = resf(0, 4) / resf(0, 17)
         For Each k As Integer In {3, 13, BeamSRC.OptMax}
             datf1(k) *= 10
@@ -84,7 +83,6 @@ Public Class BeamSRCTest
     <Fact>
     Public Sub EachCheckStartsFromClearedResults()
         Read(1)
-        BeamSRC.beam_150(datf1, datf2, dati1, dati2, resf, opt, ud, kei_mat)
         Assert.True(resf(0, 26) > 0)
         For Each k As Integer In {3, 5, BeamSRC.OptMax, 25}
             datf1(k) = 0
@@ -98,7 +96,6 @@ Public Class BeamSRCTest
     <Fact>
     Public Sub SheetPrintsABottomFaceShortTermMomentWithoutATopFaceOne()
         Read(1)
-        BeamSRC.beam_150(datf1, datf2, dati1, dati2, resf, opt, ud, kei_mat)
         Dim sheet = Function() As Byte()
                         Using bmp As New Bitmap(850, 1100), g As Graphics = Graphics.FromImage(bmp), png As New MemoryStream()
                             g.Clear(Color.White)
